@@ -103,6 +103,28 @@ Public Class Hangman
     Private Sub lstLetters_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLetters.SelectedIndexChanged
 
     End Sub
+    Friend Function GetImage(ByVal sz As Size) As Image
+        ' Gallows, then one more part of the figure for each miss counted in lblChances.
+        Dim bmp As New Bitmap(sz.Width, sz.Height)
+        Dim g As Graphics = Graphics.FromImage(bmp)
+        Dim w As Integer = sz.Width, h As Integer = sz.Height
+        Dim p As New Pen(Color.Black, 3)
+        g.DrawLine(p, w \ 10, h - 10, w \ 2, h - 10)
+        g.DrawLine(p, w \ 5, h - 10, w \ 5, 10)
+        g.DrawLine(p, w \ 5, 10, w * 3 \ 5, 10)
+        g.DrawLine(p, w * 3 \ 5, 10, w * 3 \ 5, h \ 5)
+        Dim misses As Integer = Val(lblChances.Text)
+        Dim cx As Integer = w * 3 \ 5, r As Integer = h \ 10
+        If misses >= 1 Then g.DrawEllipse(p, cx - r, h \ 5, r * 2, r * 2)
+        If misses >= 2 Then g.DrawLine(p, cx, h \ 5 + r * 2, cx, h * 3 \ 5)
+        If misses >= 3 Then g.DrawLine(p, cx, h \ 5 + r * 3, cx - w \ 8, h * 2 \ 5)
+        If misses >= 4 Then g.DrawLine(p, cx, h \ 5 + r * 3, cx + w \ 8, h * 2 \ 5)
+        If misses >= 5 Then g.DrawLine(p, cx, h * 3 \ 5, cx - w \ 8, h * 4 \ 5)
+        If misses >= 6 Then g.DrawLine(p, cx, h * 3 \ 5, cx + w \ 8, h * 4 \ 5)
+        g.Dispose()
+        Return bmp
+    End Function
+
     Friend Sub HigherHangMan()
 
     End Sub
@@ -114,7 +136,7 @@ Public Class Hangman
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim r As New Random
         Dim rr As Integer
-        rr = r.Next(1, 10)
+        rr = r.Next(1, 11)
         If rr = 1 Then
             Me.BackColor = Color.Aqua
         End If

@@ -1,0 +1,3 @@
+Public Class AboutEltaTor_OS
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Black_Jack
+
+End Class

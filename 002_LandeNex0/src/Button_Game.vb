@@ -1,0 +1,3 @@
+Public Class Button_Game
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Calculator
+
+End Class

@@ -1,0 +1,3 @@
+Public Class EltaTor_AntiVirusVb
+
+End Class

@@ -1,0 +1,3 @@
+Public Class EltaTor_Explorer
+
+End Class

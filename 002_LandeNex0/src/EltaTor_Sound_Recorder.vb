@@ -1,0 +1,3 @@
+Public Class EltaTor_Sound_Recorder
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Error_Gen
+
+End Class

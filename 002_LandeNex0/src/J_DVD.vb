@@ -1,0 +1,3 @@
+Public Class J_DVD
+
+End Class

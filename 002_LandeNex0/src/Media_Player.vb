@@ -1,0 +1,3 @@
+Public Class Media_Player
+
+End Class

@@ -1,0 +1,3 @@
+Public Class PaintForm
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Pic_Viewer
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Rock_Paper_Scissors
+
+End Class

@@ -1,0 +1,16 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Task_Manager
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        Me.ClientSize = New System.Drawing.Size(284, 261)
+        Me.Name = "Task_Manager"
+        Me.Text = "Task_Manager"
+        Me.ResumeLayout(False)
+    End Sub
+End Class

@@ -1,0 +1,3 @@
+Public Class Task_Manager
+
+End Class

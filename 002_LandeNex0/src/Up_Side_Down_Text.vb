@@ -1,0 +1,3 @@
+Public Class Up_Side_Down_Text
+
+End Class

@@ -1,0 +1,50 @@
+' Test helper: answers the modal box or dialog that the code under test opens, from a WinForms timer
+' that ticks inside the modal loop, and keeps what it saw.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class Modal
+    Private WithEvents timer As New Timer With {.Interval = 100}
+    Private ReadOnly before As New List(Of Form)
+    Private ReadOnly answer As Action(Of Form)
+    Public ReadOnly Texts As New List(Of String)
+
+    ' answer gets each new modal form in turn; it is called again on later ticks until it closes the form.
+    Public Sub New(Optional answer As Action(Of Form) = Nothing)
+        Me.answer = If(answer, Sub(f) f.Close())
+        before.AddRange(Application.OpenForms.Cast(Of Form)())
+        timer.Start()
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs) Handles timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not before.Contains(f) AndAlso f.Modal Then
+                Dim msg = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim t As String = If(msg Is Nothing, f.Text, CStr(msg.GetValue(f)))
+                If Texts.Count = 0 OrElse Texts.Last() <> t Then Texts.Add(t)
+                answer(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub [Stop]()
+        timer.Stop()
+        timer.Dispose()
+    End Sub
+
+    ' Fills a file dialog's name box with path and presses its default (Open/Save) button.
+    Public Shared Sub FileName(f As Form, path As String)
+        For Each c As Control In All(f)
+            If TypeOf c Is ComboBox AndAlso c.Visible Then c.Text = path
+        Next
+        f.AcceptButton.PerformClick()
+    End Sub
+
+    Private Shared Iterator Function All(c As Control) As IEnumerable(Of Control)
+        For Each k As Control In c.Controls
+            Yield k
+            For Each d In All(k)
+                Yield d
+            Next
+        Next
+    End Function
+End Class
