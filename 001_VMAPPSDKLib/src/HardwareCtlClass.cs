@@ -24,6 +24,10 @@ namespace VMAPPSDKLib
         [DispIdAttribute(4)]
         [MethodImplAttribute(MethodImplOptions.InternalCall)]
         public virtual extern void Refresh([In()] [ComAliasName("VMAPPSDKLib.HardwareCtlRefreshType")] HardwareCtlRefreshType reason);
+
+        public virtual extern event _IHardwareCtlEvents_OnItemChangingEventHandler OnItemChanging;
+        public virtual extern event _IHardwareCtlEvents_OnDblClickEventHandler OnDblClick;
+        public virtual extern event _IHardwareCtlEvents_InitContextMenuEventHandler InitContextMenu;
     }
     
     /// <summary>

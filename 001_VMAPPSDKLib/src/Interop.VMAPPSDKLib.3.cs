@@ -15,6 +15,7 @@ namespace VMAPPSDKLib
     {
         [DispId(6)]
         public virtual extern void CustomizeToolbar();
+        public virtual extern event _ISnapshotToolbarCtlEvents_ButtonClickedEventHandler ButtonClicked;
     }
 
     [ComImport, ClassInterface(ClassInterfaceType.None), Guid("13E86A0C-FE7D-4573-A41D-6B5B00CCFE22"), TypeLibType(TypeLibTypeFlags.FCanCreate)]
@@ -66,6 +67,12 @@ namespace VMAPPSDKLib
         public virtual extern void HandleNewFolder([In] bool openDialog);
         [DispId(9)]
         public virtual extern void SetSelectedItemState([In, MarshalAs(UnmanagedType.BStr)] string newState);
+        public virtual extern event _IVMListCtlEvents_BrowseVMEventHandler BrowseVM;
+        public virtual extern event _IVMListCtlEvents_ButtonClickedEventHandler ButtonClicked;
+        public virtual extern event _IVMListCtlEvents_WatchReqStatusEventHandler WatchReqStatus;
+        public virtual extern event _IVMListCtlEvents_InitContextMenuEventHandler InitContextMenu;
+        public virtual extern event _IVMListCtlEvents_BrowseTeamEventHandler BrowseTeam;
+        public virtual extern event _IVMListCtlEvents_BrowseVMorTeamEventHandler BrowseVMorTeam;
     }
 
     /// <summary>
@@ -113,6 +120,8 @@ namespace VMAPPSDKLib
     {
         [DispId(12)]
         public virtual extern void CustomizeToolbar();
+        public virtual extern event _IVMToolbarCtlEvents_WatchReqStatusEventHandler WatchReqStatus;
+        public virtual extern event _IVMToolbarCtlEvents_ButtonClickedEventHandler ButtonClicked;
     }
 
     [ComImport, Guid("BEF9DF7B-55D8-4AE4-ADF6-12E8D4F9A123"), ClassInterface(ClassInterfaceType.None), ComSourceInterfaces("VMAPPSDKLib._IViewToolbarCtlEvents\0\0"), TypeLibType(TypeLibTypeFlags.FCanCreate)]
@@ -126,6 +135,7 @@ namespace VMAPPSDKLib
         public virtual extern void SetTooltip([In, ComAliasName("VMAPPSDKLib.VMToolbarButtonId")] VMToolbarButtonId btnId, [In, MarshalAs(UnmanagedType.BStr)] string newVal);
         [DispId(7)]
         public virtual extern void CustomizeToolbar();
+        public virtual extern event _IViewToolbarCtlEvents_ButtonClickedEventHandler ButtonClicked;
     }
 
     [ComImport, Guid("C0F98577-FC80-4D0A-86B2-6D4E045EDF8E"), ClassInterface(ClassInterfaceType.None), TypeLibType(TypeLibTypeFlags.FCanCreate)]

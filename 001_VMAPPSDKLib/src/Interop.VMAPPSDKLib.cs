@@ -133,10 +133,29 @@ namespace VMAPPSDKLib
         public void Dispose()
         {
             // Runs the provider's finalization logic now instead of waiting for the collector.
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             // Suppressing finalization keeps the same logic from running a second time when the
             // object is collected.
             GC.SuppressFinalize(this);
+        }
+    }
+
+    [ClassInterface(ClassInterfaceType.None)]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    public sealed class _IVmdbTreeCtlEvents_SinkHelper: _IVmdbTreeCtlEvents
+    {
+        public _IVmdbTreeCtlEvents_AfterSelectEventHandler m_AfterSelectDelegate;
+        public int m_dwCookie;
+        public void AfterSelect(string VmdbPath)
+        {
+            if (m_AfterSelectDelegate != null)
+                m_AfterSelectDelegate(VmdbPath);
+        }
+        internal _IVmdbTreeCtlEvents_SinkHelper()
+        { 
+            m_dwCookie = 0; 
+            m_AfterSelectDelegate = null; 
+        
         }
     }
 
@@ -537,7 +556,7 @@ namespace VMAPPSDKLib
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }
@@ -660,7 +679,7 @@ namespace VMAPPSDKLib
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }
@@ -837,7 +856,7 @@ namespace VMAPPSDKLib
         /// </summary>
         public void Dispose()
         {
-            this.Finalize();
+            typeof(object).GetMethod("Finalize", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             GC.SuppressFinalize(this);
         }
     }

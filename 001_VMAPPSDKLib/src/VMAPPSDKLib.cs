@@ -234,6 +234,13 @@ namespace VMAPPSDKLib
 		[DispId(13)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void ResetTeam();
+
+		public virtual extern event _IMksCtlEvents_VirtualScreenResizedEventHandler VirtualScreenResized;
+		public virtual extern event _IMksCtlEvents_InputGrabChangedEventHandler InputGrabChanged;
+		public virtual extern event _IMksCtlEvents_MsgEventHandler Msg;
+		public virtual extern event _IMksCtlEvents_InitContextMenuEventHandler InitContextMenu;
+		public virtual extern event _IMksCtlEvents_EnterMultiMKSSplitterMovedEventHandler EnterMultiMKSSplitterMoved;
+		public virtual extern event _IMksCtlEvents_ExitMultiMKSSplitterMovedEventHandler ExitMultiMKSSplitterMoved;
 	}
 
 	/// <summary>
@@ -258,6 +265,13 @@ namespace VMAPPSDKLib
 		[DispId(13)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void ResetTeam();
+
+		public virtual extern event _IMksCtlEvents_VirtualScreenResizedEventHandler VirtualScreenResized;
+		public virtual extern event _IMksCtlEvents_InputGrabChangedEventHandler InputGrabChanged;
+		public virtual extern event _IMksCtlEvents_MsgEventHandler Msg;
+		public virtual extern event _IMksCtlEvents_InitContextMenuEventHandler InitContextMenu;
+		public virtual extern event _IMksCtlEvents_EnterMultiMKSSplitterMovedEventHandler EnterMultiMKSSplitterMoved;
+		public virtual extern event _IMksCtlEvents_ExitMultiMKSSplitterMovedEventHandler ExitMultiMKSSplitterMoved;
 	}
 
 	[Guid("F665FA34-EFA7-4DFF-BEE6-AD27FA396C2B")]
@@ -301,6 +315,11 @@ namespace VMAPPSDKLib
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(6)]
 		public virtual extern void ActivateLink([In] int linkID, [In] int force = 0);
+
+		public virtual extern event _INavigationCtlEvents_OnSelChangingEventHandler OnSelChanging;
+		public virtual extern event _INavigationCtlEvents_OnSelChangedEventHandler OnSelChanged;
+		public virtual extern event _INavigationCtlEvents_OnAddPageEventHandler OnAddPage;
+		public virtual extern event _INavigationCtlEvents_OnRemovePageEventHandler OnRemovePage;
 	}
 
 	[Guid("EDC2CFE2-97C9-41C3-80E9-9BB55B5A1ADE")]
@@ -323,6 +342,10 @@ namespace VMAPPSDKLib
 		[DispId(4)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void SelectItem([In] [MarshalAs(UnmanagedType.BStr)] string itemPath, [In] int node, [In] bool expand);
+
+		public virtual extern event _IPolicyCtlEvents_OnSelChangingEventHandler OnSelChanging;
+		public virtual extern event _IPolicyCtlEvents_OnSelChangedEventHandler OnSelChanged;
+		public virtual extern event _IPolicyCtlEvents_OpenVMConfigEventHandler OpenVMConfig;
 	}
 
 	/// <summary>
@@ -366,6 +389,12 @@ namespace VMAPPSDKLib
 		[DispId(3)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		public virtual extern void EditProjName();
+
+		public virtual extern event _IProjCtlEvents_BrowseProjEventHandler BrowseProj;
+		public virtual extern event _IProjCtlEvents_BrowseProjAppEventHandler BrowseProjApp;
+		public virtual extern event _IProjCtlEvents_BrowseProjMVMEventHandler BrowseProjMVM;
+		public virtual extern event _IProjCtlEvents_InitContextMenuEventHandler InitContextMenu;
+		public virtual extern event _IProjCtlEvents_RemoveProjMVMEventHandler RemoveProjMVM;
 	}
 
 	[TypeLibType(2)]
@@ -378,6 +407,8 @@ namespace VMAPPSDKLib
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(5)]
 		public virtual extern void CustomizeToolbar();
+
+		public virtual extern event _IProjToolbarCtlEvents_ButtonClickedEventHandler ButtonClicked;
 	}
 
 	[TypeLibType(2)]
@@ -390,5 +421,10 @@ namespace VMAPPSDKLib
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(7)]
 		public virtual extern void HandleVmRename();
+
+		public virtual extern event _IRegVmsCtlEvents_BrowseVMEventHandler BrowseVM;
+		public virtual extern event _IRegVmsCtlEvents_RegVmsButtonClickedEventHandler RegVmsButtonClicked;
+		public virtual extern event _IRegVmsCtlEvents_WatchReqStatusEventHandler WatchReqStatus;
+		public virtual extern event _IRegVmsCtlEvents_InitContextMenuEventHandler InitContextMenu;
 	}
 }

@@ -212,6 +212,29 @@ namespace VMAPPSDKLib
 		{
 			m_ConnectionPointContainer = (System.Runtime.InteropServices.ComTypes.IConnectionPointContainer) obj;
 		}
+
+		/// <summary>
+		/// Unadvises every sink still in the list and releases the connection point. A finalizer
+		/// must not throw, so a failure ends it quietly.
+		/// </summary>
+		~_IPolicyCtlEvents_EventProvider()
+		{
+			lock (this)
+			{
+				try
+				{
+					if (m_ConnectionPoint != null)
+					{
+						foreach (_IPolicyCtlEvents_SinkHelper eventSink in m_aEventSinkHelpers)
+							m_ConnectionPoint.Unadvise(eventSink.m_dwCookie);
+						Marshal.ReleaseComObject(m_ConnectionPoint);
+					}
+				}
+				catch (Exception)
+				{
+				}
+			}
+		}
 		#endregion
 
 		#region IDisposable Members

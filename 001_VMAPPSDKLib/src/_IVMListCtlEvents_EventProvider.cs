@@ -372,6 +372,29 @@ namespace VMAPPSDKLib
                 (IConnectionPointContainer)RCWobj;
         }
         
+        /// <summary>
+        /// Unadvises every helper still in the list and releases the connection point. A finalizer
+        /// must not throw, so a failure ends it quietly.
+        /// </summary>
+        ~_IVMListCtlEvents_EventProvider()
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (this.m_ConnectionPoint != null)
+                    {
+                        foreach (_IVMListCtlEvents_SinkHelper eventSinkHelper in this.m_aEventSinkHelpers)
+                            this.m_ConnectionPoint.Unadvise(eventSinkHelper.m_dwCookie);
+                        Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                    }
+                }
+                catch (Exception)
+                {
+                }
+            }
+        }
+        
         public void Dispose()
         {
             typeof(object).GetMethod("Finalize", BindingFlags.NonPublic | BindingFlags.Instance).Invoke(this, null);

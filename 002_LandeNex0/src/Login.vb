@@ -13,16 +13,11 @@ Public Class Login
 
         If Usernamebox1.Text = "Administrator" And Passwordbox1.Text = "" Then
             'does nothing
-        End If
-        If Usernamebox1.Text = "Guest" And Passwordbox1.Text = "" Then
+        ElseIf Usernamebox1.Text = "Guest" And Passwordbox1.Text = "" Then
             'does nothing
-        End If
-        If Usernamebox1.Text = "User" And Passwordbox1.Text = "" Then
+        ElseIf Usernamebox1.Text = "User" And Passwordbox1.Text = "" Then
             'does nothing
-        End If
-        ' The Else below pairs with this If alone, so every other name, including the three
-        ' checked above, gets the failure message.
-        If Usernamebox1.Text = "Admin" And Passwordbox1.Text = "" Then
+        ElseIf Usernamebox1.Text = "Admin" And Passwordbox1.Text = "" Then
             If CheckBox1.Checked = True Then
                 My.Settings.Username = Usernamebox1.Text
                 My.Settings.Save()

@@ -1,6 +1,7 @@
 Public Class LoginTests
 
-    Private Function Speech(act As Action) As String
+    ' Runs act with standard output caught: the speech stand-in writes what is spoken there.
+    Friend Shared Function Speech(act As Action) As String
         Dim out As New StringWriter, old = Console.Out
         Console.SetOut(out)
         Try
@@ -11,18 +12,56 @@ Public Class LoginTests
         Return out.ToString()
     End Function
 
-    <Fact>
-    Public Sub AdminLogsInAndOpensDesktop()
+    Private Function OpenLogin(name As String, password As String) As Login
+        MySettings.Default.Username = name
+        MySettings.Default.Password = password
+        MyProject.Forms.Login = Nothing
         Dim login = MyProject.Forms.Login
         login.Show()
+        Return login
+    End Function
+
+    <Fact>
+    Public Sub OpenShowsStoredNameAndPassword()
+        Dim login = OpenLogin("Guest", "pw")
+        Assert.Equal("Guest", login.Usernamebox1.Text)
+        Assert.Equal("pw", login.Passwordbox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AdminLogsInOpensDesktopAndIsRemembered()
+        Dim login = OpenLogin("", "")
         login.Usernamebox1.Text = "Admin"
-        login.Passwordbox1.Text = ""
+        login.CheckBox1.Checked = True
         Dim box As New Modal()
         Dim said = Speech(Sub() login.Button1.PerformClick())
         box.Stop()
         Assert.Equal({"You Are Logged In"}, box.Texts)
         Assert.True(MyProject.Forms.EltaTor_OS.Visible)
         Assert.Contains("Logging On", said)
-        Assert.Equal("Admin", MyProject.Forms.Login.Usernamebox1.Text)
+        Assert.Equal("Admin", MySettings.Default.Username)
+    End Sub
+
+    <Theory>
+    <InlineData("Guest", "", False)>
+    <InlineData("Administrator", "", False)>
+    <InlineData("Bob", "", True)>
+    <InlineData("Admin", "secret", True)>
+    Public Sub OnlyUnknownNamesOrPasswordsFail(name As String, password As String, fails As Boolean)
+        Dim login = OpenLogin(name, password)
+        Dim box As New Modal()
+        Dim said = Speech(Sub() login.Button1.PerformClick())
+        box.Stop()
+        Assert.Equal(If(fails, {"Incorrect Username or Password"}, {}), box.Texts)
+        Assert.Equal(fails, said.Contains("Your Username Or Password Is Incorrect"))
+    End Sub
+
+    <Fact>
+    Public Sub ForgetMeClearsStoredAndShownValues()
+        Dim login = OpenLogin("Admin", "pw")
+        login.Button2.PerformClick()
+        Assert.Equal("", MySettings.Default.Username)
+        Assert.Equal("", MySettings.Default.Password)
+        Assert.Equal("", login.Usernamebox1.Text & login.Passwordbox1.Text)
     End Sub
 End Class
