@@ -7,8 +7,12 @@ Public Class Task_Manager
     ' Refresh: one row per running process, its name and its id.
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         ListView1.Items.Clear()
-        For Each p As Process In Process.GetProcesses().OrderBy(Function(x) x.ProcessName)
-            ListView1.Items.Add(p.ProcessName).SubItems.Add(p.Id.ToString())
+        For Each p As Process In Process.GetProcesses()
+            Try
+                ListView1.Items.Add(p.ProcessName).SubItems.Add(p.Id.ToString())
+            Catch ex As InvalidOperationException
+                ' The process ended while the list was being made.
+            End Try
         Next
     End Sub
 
