@@ -39,7 +39,7 @@ Public Class DesktopTests
         Assert.Equal(DateString, d.Label7.Text)
         Assert.Equal(DateString, d.Label12.Text)
         Assert.Equal(d.Label6.Text, d.Label11.Text)
-        Assert.True(Date.Parse(d.Label6.Text) <= TimeOfDay.AddSeconds(1))
+        Assert.InRange((Date.Now - Date.Parse(d.Label6.Text)).TotalSeconds, -1, 3)
     End Sub
 
     <Fact>
@@ -73,7 +73,7 @@ Public Class DesktopTests
         Assert.Equal(pic, d.AxWindowsMediaPlayer1.URL)
         box.Stop()
         d.ColorDialog1.Color = Color.Red
-        box = New Modal(Sub(f) f.AcceptButton.PerformClick())
+        box = New Modal(Sub(f) Modal.Press(f, "OK"))
         d.Button22.PerformClick()
         box.Stop()
         Assert.Equal(Color.Red.ToArgb(), d.Panel3.BackColor.ToArgb())
@@ -115,6 +115,7 @@ Public Class DesktopTests
     <Fact>
     Public Sub WebPanelOpensNavigatesAndCloses()
         Dim d = OpenDesktop()
+        d.Button20.PerformClick()
         d.Button41.PerformClick()
         Assert.True(d.Panel5.Visible)
         d.TextBox2.Text = "about:blank"
@@ -150,6 +151,7 @@ Public Class DesktopTests
     <Fact>
     Public Sub EveryAppButtonAndMenuOpensItsForm()
         Dim d = OpenDesktop()
+        d.Button20.PerformClick()
         Dim opens As Object() = {
             d.Button3, "Form2",
             d.NotePadToolStripMenuItem, "Form2",

@@ -39,6 +39,11 @@ Public Class Modal
         f.AcceptButton.PerformClick()
     End Sub
 
+    ' Presses the button of f whose text is text.
+    Public Shared Sub Press(f As Form, text As String)
+        All(f).OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
     Private Shared Iterator Function All(c As Control) As IEnumerable(Of Control)
         For Each k As Control In c.Controls
             Yield k

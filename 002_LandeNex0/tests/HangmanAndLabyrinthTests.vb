@@ -1,0 +1,105 @@
+Public Class HangmanAndLabyrinthTests
+
+    Private Function OpenHangman() As Hangman
+        MyProject.Forms.Hangman = Nothing
+        Dim d = MyProject.Forms.EltaTor_OS
+        d.Show()
+        d.HangmanToolStripMenuItem.PerformClick()
+        Return MyProject.Forms.Hangman
+    End Function
+
+    Private Function Guess(h As Hangman, letter As String) As List(Of String)
+        h.lstLetters.SelectedItem = letter
+        Dim box As New Modal()
+        h.btnGuess.PerformClick()
+        box.Stop()
+        Return box.Texts
+    End Function
+
+    <Fact>
+    Public Sub NewGamePicksALongEnoughWordAndDrawsTheGallows()
+        Dim h = OpenHangman()
+        h.NumericUpDown1.Value = 9
+        h.Button1.PerformClick()
+        Dim word = h.Label2.Text
+        Assert.True(word.Length >= 9)
+        Assert.Equal(New String("-"c, word.Length), h.lblGuess.Text)
+        Assert.Equal(26, h.lstLetters.Items.Count)
+        Assert.Equal("0", h.lblChances.Text)
+        Assert.Equal(h.PictureBox1.Size, h.PictureBox1.Image.Size)
+    End Sub
+
+    <Fact>
+    Public Sub GuessesFillPlacesCountMissesAndWin()
+        Dim h = OpenHangman()
+        Dim word = h.Label2.Text
+        Dim miss = "ABCDEFGHIJKLMNOPQRSTUVWXYZ".First(Function(c) Not word.Contains(Char.ToLower(c))).ToString()
+        Dim before = DirectCast(h.PictureBox1.Image.Clone(), Bitmap)
+        Assert.Empty(Guess(h, miss))
+        Assert.Equal("1", h.lblChances.Text)
+        Assert.False(Enumerable.Range(0, before.Width).All(Function(x) Enumerable.Range(0, before.Height).All(Function(y) before.GetPixel(x, y) = DirectCast(h.PictureBox1.Image, Bitmap).GetPixel(x, y))))
+        Dim first = word(0).ToString().ToUpper()
+        Guess(h, first)
+        Assert.Equal(first, h.lblGuess.Text.Substring(0, 1))
+        Dim won As List(Of String) = Nothing
+        For Each c In word.ToUpper().Distinct().Skip(1)
+            won = Guess(h, c.ToString())
+        Next
+        Assert.Equal({"You Win!"}, won)
+        Assert.Equal("0", h.lblChances.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SixthMissLosesAndNoLetterAsksForOne()
+        Dim h = OpenHangman()
+        Dim word = h.Label2.Text
+        Dim misses = "ABCDEFGHIJKLMNOPQRSTUVWXYZ".Where(Function(c) Not word.Contains(Char.ToLower(c))).Take(6).ToList()
+        Dim lost As List(Of String) = Nothing
+        For Each c In misses
+            lost = Guess(h, c.ToString())
+        Next
+        Assert.Equal({"You Lose! The Word Was: " & word.ToUpper()}, lost)
+        Assert.False(h.btnGuess.Enabled)
+        h.btnGuess.Enabled = True
+        h.lstLetters.SelectedIndex = -1
+        Dim box As New Modal()
+        h.btnGuess.PerformClick()
+        box.Stop()
+        Assert.Equal({"Select A Letter!"}, box.Texts)
+    End Sub
+
+    <Fact>
+    Public Sub GiveUpShowsTheWordAndStartsAnew()
+        Dim h = OpenHangman()
+        Dim word = h.Label2.Text
+        Guess(h, "ABCDEFGHIJKLMNOPQRSTUVWXYZ".First(Function(c) Not word.Contains(Char.ToLower(c))).ToString())
+        Dim box As New Modal()
+        h.Button2.PerformClick()
+        box.Stop()
+        Assert.Equal({"You Lose! The Word Was: " & word.ToUpper()}, box.Texts)
+        Assert.Equal("0", h.lblChances.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LabyrinthWallsDisableFinishStartEnablesItAndFinishWins()
+        Dim d = MyProject.Forms.EltaTor_OS
+        d.Show()
+        d.TheLabyrinthToolStripMenuItem.PerformClick()
+        Dim m = MyProject.Forms.The_Labyrinth__EltaTor_Co_
+        m.Location = Point.Empty
+        m.Activate()
+        m.Button2.PerformClick()
+        Assert.False(m.Button2.Visible)
+        Cursor.Position = m.ShapeContainer1.PointToScreen(New Point(80, 417))
+        DesktopTests.Wait(1500)
+        Assert.False(m.Button1.Enabled)
+        Cursor.Position = m.Label1.PointToScreen(New Point(10, 6))
+        DesktopTests.Wait(1500)
+        Assert.True(m.Button1.Enabled)
+        Dim box As New Modal()
+        m.Button1.PerformClick()
+        box.Stop()
+        Assert.Equal({"YOU WON!"}, box.Texts)
+        Assert.False(m.Visible)
+    End Sub
+End Class
