@@ -192,12 +192,4 @@ Public Class DesktopTests
             shown.Hide()
         Next
     End Sub
-
-    <Fact>
-    Public Sub TextToSpeechOpensForm3AndSpeaks()
-        Dim d = OpenDesktop()
-        Dim said = LoginTests.Speech(Sub() d.TextToSpeechToolStripMenuItem.PerformClick())
-        Assert.True(MyProject.Forms.Form3.Visible)
-        Assert.Contains("Welcome To Text To Speech", said)
-    End Sub
 End Class

@@ -49,16 +49,13 @@ Public Class TextAppsTests
     <Fact>
     Public Sub TextToSpeechSpeaksTheBox()
         Dim d = Desktop()
-        Dim said As New StringWriter, old = Console.Out
-        Console.SetOut(said)
-        Try
-            d.TextToSpeechToolStripMenuItem.PerformClick()
-            MyProject.Forms.Form3.TextBox1.Text = "Good morning"
-            MyProject.Forms.Form3.Button1.PerformClick()
-        Finally
-            Console.SetOut(old)
-        End Try
-        Assert.Equal({"Welcome To Text To Speech", "Good morning"}, said.ToString().Split({vbLf, vbCr}, StringSplitOptions.RemoveEmptyEntries))
+        Dim said = LoginTests.Speech(Sub()
+                                         d.TextToSpeechToolStripMenuItem.PerformClick()
+                                         MyProject.Forms.Form3.TextBox1.Text = "Good morning"
+                                         MyProject.Forms.Form3.Button1.PerformClick()
+                                     End Sub)
+        Assert.True(MyProject.Forms.Form3.Visible)
+        Assert.Equal({"Welcome To Text To Speech", "Good morning"}, said.Split({vbLf, vbCr}, StringSplitOptions.RemoveEmptyEntries))
     End Sub
 
     <Fact>
