@@ -31,8 +31,14 @@ Public Class Modal
         timer.Dispose()
     End Sub
 
-    ' Fills a file dialog's name box with path and presses its default (Open/Save) button.
+    ' Fills a file dialog's name box with path and presses its default (Open/Save) button, a second after
+    ' the dialog opened: Mono's file dialog makes picture thumbnails on a thread, and closing it while that
+    ' thread waits on the form deadlocks.
+    Private Shared ReadOnly opened As New Dictionary(Of Form, DateTime)
     Public Shared Sub FileName(f As Form, path As String)
+        If Not opened.ContainsKey(f) Then opened(f) = DateTime.Now
+        If (DateTime.Now - opened(f)).TotalSeconds < 1 Then Return
+        opened.Remove(f)
         For Each c As Control In All(f)
             If TypeOf c Is ComboBox AndAlso c.Visible Then c.Text = path
         Next
