@@ -1,6 +1,7 @@
 Public Class DesktopTests
 
-    Private Function OpenDesktop(Optional ByRef said As String = Nothing) As EltaTor_OS
+    ' A new desktop, opened as the login opens it, so that no other test's panels or sizes carry over.
+    Friend Shared Function OpenDesktop(Optional ByRef said As String = Nothing) As EltaTor_OS
         MyProject.Forms.EltaTor_OS = Nothing
         Dim d As EltaTor_OS = Nothing
         said = LoginTests.Speech(Sub()

@@ -2,8 +2,7 @@ Public Class GamesTests
 
     ' The desktop with its games panel opened (Button20).
     Private Function Desktop() As EltaTor_OS
-        Dim d = MyProject.Forms.EltaTor_OS
-        d.Show()
+        Dim d = DesktopTests.OpenDesktop()
         d.Button20.PerformClick()
         Return d
     End Function

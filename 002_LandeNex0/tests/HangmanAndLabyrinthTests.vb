@@ -2,8 +2,7 @@ Public Class HangmanAndLabyrinthTests
 
     Private Function OpenHangman() As Hangman
         MyProject.Forms.Hangman = Nothing
-        Dim d = MyProject.Forms.EltaTor_OS
-        d.Show()
+        Dim d = DesktopTests.OpenDesktop()
         d.HangmanToolStripMenuItem.PerformClick()
         Return MyProject.Forms.Hangman
     End Function
@@ -82,8 +81,7 @@ Public Class HangmanAndLabyrinthTests
 
     <Fact>
     Public Sub LabyrinthWallsDisableFinishStartEnablesItAndFinishWins()
-        Dim d = MyProject.Forms.EltaTor_OS
-        d.Show()
+        Dim d = DesktopTests.OpenDesktop()
         d.TheLabyrinthToolStripMenuItem.PerformClick()
         Dim m = MyProject.Forms.The_Labyrinth__EltaTor_Co_
         m.Location = Point.Empty

@@ -9,12 +9,6 @@ Public Class MediaAppsTests
         box.Stop()
     End Sub
 
-    Private Function Desktop() As EltaTor_OS
-        Dim d = MyProject.Forms.EltaTor_OS
-        d.Show()
-        Return d
-    End Function
-
     Private Sub Mouse(c As Control, name As String, x As Integer, y As Integer)
         GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
@@ -27,7 +21,7 @@ Public Class MediaAppsTests
     Public Sub MediaPlayerPlaysChosenFile()
         TempFile(".mp3")
         File.WriteAllBytes(path, {})
-        Desktop().MediaPlayerToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().MediaPlayerToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.Media_Player
         Choose(Sub() f.Button1.PerformClick())
         File.Delete(path)
@@ -41,7 +35,7 @@ Public Class MediaAppsTests
             b.SetPixel(1, 1, Color.Red)
             b.Save(path)
         End Using
-        Desktop().PicViewerToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().PicViewerToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.Pic_Viewer
         Choose(Sub() f.Button1.PerformClick())
         File.Delete(path)
@@ -51,7 +45,7 @@ Public Class MediaAppsTests
     <Fact>
     Public Sub PaintDrawsClearsAndSaves()
         TempFile(".png")
-        Desktop().PaintToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().PaintToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.PaintForm
         Mouse(f.PictureBox1, "OnMouseDown", 10, 20)
         Mouse(f.PictureBox1, "OnMouseMove", 60, 20)
@@ -69,7 +63,7 @@ Public Class MediaAppsTests
     Public Sub FlashPlayerLoadsChosenMovie()
         TempFile(".swf")
         File.WriteAllBytes(path, {})
-        Desktop().JDVDToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().JDVDToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.J_DVD
         Choose(Sub() f.Button1.PerformClick())
         File.Delete(path)
@@ -79,7 +73,7 @@ Public Class MediaAppsTests
     <Fact>
     Public Sub RecordingIsSavedAsWav()
         TempFile(".wav")
-        Desktop().SndRecToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().SndRecToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.EltaTor_Sound_Recorder
         f.Button1.PerformClick()
         Threading.Thread.Sleep(500)

@@ -1,14 +1,8 @@
 Public Class TextAppsTests
 
-    Private Function Desktop() As EltaTor_OS
-        Dim d = MyProject.Forms.EltaTor_OS
-        d.Show()
-        Return d
-    End Function
-
     <Fact>
     Public Sub NotePadSavesClearsAndOpensAFile()
-        Desktop().NotePadToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().NotePadToolStripMenuItem.PerformClick()
         Dim pad = MyProject.Forms.Form2
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "notepad-" & Guid.NewGuid().ToString("N") & ".txt")
         Try
@@ -32,7 +26,7 @@ Public Class TextAppsTests
 
     <Fact>
     Public Sub InternetGoesToTheTypedAddressWithoutAPageEngine()
-        Desktop().InternetToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().InternetToolStripMenuItem.PerformClick()
         Dim web = MyProject.Forms.Form1
         Assert.True(web.Visible)
         web.TextBox1.Text = "http://example.com/"
@@ -48,7 +42,7 @@ Public Class TextAppsTests
 
     <Fact>
     Public Sub TextToSpeechSpeaksTheBox()
-        Dim d = Desktop()
+        Dim d = DesktopTests.OpenDesktop()
         Dim said = LoginTests.Speech(Sub()
                                          d.TextToSpeechToolStripMenuItem.PerformClick()
                                          MyProject.Forms.Form3.TextBox1.Text = "Good morning"
@@ -60,7 +54,7 @@ Public Class TextAppsTests
 
     <Fact>
     Public Sub UpSideDownTextTurnsAMixedSentenceOverAndBack()
-        Desktop().UpSideDownTextToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().UpSideDownTextToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.Up_Side_Down_Text
         ' Letters of both cases, digits and punctuation turn over, the order is reversed, and # has no
         ' look-alike so it stays.
@@ -72,7 +66,7 @@ Public Class TextAppsTests
 
     <Fact>
     Public Sub ErrorGenShowsTheChosenMessageBox()
-        Desktop().ErrorGen10EltaTorOSToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().ErrorGen10EltaTorOSToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.Error_Gen
         f.TextBox1.Text = "Disk Error"
         f.TextBox2.Text = "Drive C: is full"
@@ -92,7 +86,7 @@ Public Class TextAppsTests
 
     <Fact>
     Public Sub AboutShowsNameAndVersionAndOkCloses()
-        Desktop().AboutEltaTorOSToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().AboutEltaTorOSToolStripMenuItem.PerformClick()
         Dim about = MyProject.Forms.AboutEltaTor_OS
         Assert.True(about.Visible)
         Assert.Equal("EltaTor OS 1.0", about.Label1.Text)

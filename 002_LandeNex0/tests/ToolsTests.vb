@@ -1,11 +1,5 @@
 Public Class ToolsTests
 
-    Private Function Desktop() As EltaTor_OS
-        Dim d = MyProject.Forms.EltaTor_OS
-        d.Show()
-        Return d
-    End Function
-
     Private Function Press(c As Calculator, keys As String) As String
         Dim buttons = c.Controls.OfType(Of Button)()
         For Each k In keys.Replace(" ", "")
@@ -29,7 +23,7 @@ Public Class ToolsTests
 
     <Fact>
     Public Sub CalculatorWorksOutASum()
-        Desktop().CalculatorToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().CalculatorToolStripMenuItem.PerformClick()
         Dim c = MyProject.Forms.Calculator
         Assert.True(c.Visible)
         Assert.Equal("42", Press(c, "C 4 0 + 2 ="))
@@ -37,7 +31,7 @@ Public Class ToolsTests
 
     <Fact>
     Public Sub CalculatorRules()
-        Desktop().CalculatorToolStripMenuItem.PerformClick()
+        DesktopTests.OpenDesktop().CalculatorToolStripMenuItem.PerformClick()
         Dim c = MyProject.Forms.Calculator
         ' An operator after a number applies the pending one; a second operator only replaces it.
         Assert.Equal("15", Press(c, "C 1 2 + 3 *"))
@@ -55,7 +49,7 @@ Public Class ToolsTests
     Public Sub TaskManagerEndsAProcess()
         Dim p = Process.Start("sleep", "60")
         Try
-            Desktop().TaskManagerToolStripMenuItem.PerformClick()
+            DesktopTests.OpenDesktop().TaskManagerToolStripMenuItem.PerformClick()
             Dim t = MyProject.Forms.Task_Manager
             t.Button1.PerformClick()
             Dim row = t.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = p.Id.ToString())
@@ -76,7 +70,7 @@ Public Class ToolsTests
         File.WriteAllText(Path.Combine(dir, "a.txt"), "a")
         File.WriteAllText(Path.Combine(dir, "Sub", "b.txt"), "b")
         Try
-            Desktop().ExplorerToolStripMenuItem.PerformClick()
+            DesktopTests.OpenDesktop().ExplorerToolStripMenuItem.PerformClick()
             Dim x = MyProject.Forms.EltaTor_Explorer
             Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), x.TextBox1.Text)
             x.TextBox1.Text = dir
@@ -102,7 +96,7 @@ Public Class ToolsTests
         ' The standard antivirus test file, put together here so that no file of the repo holds it.
         File.WriteAllText(bad, "X5O!P%@AP[4\PZX54(P^)7CC)7}$" & "EICAR-STANDARD-ANTIVIRUS-" & "TEST-FILE!$H+H*")
         Try
-            Desktop().EltaTorAntiVirusVbToolStripMenuItem.PerformClick()
+            DesktopTests.OpenDesktop().EltaTorAntiVirusVbToolStripMenuItem.PerformClick()
             Dim av = MyProject.Forms.EltaTor_AntiVirusVb
             Dim box As New Modal(Sub(f) PickFolder(f, dir))
             av.Button1.PerformClick()
