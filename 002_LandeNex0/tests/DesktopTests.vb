@@ -134,6 +134,8 @@ Public Class DesktopTests
         Dim d = OpenDesktop()
         d.Button42.PerformClick()
         Assert.False(d.Panel2.Visible)
+        ' Tools is on the menu bar, so a user can bring the taskbar back.
+        Assert.Same(d.MenuStrip1, d.ToolsToolStripMenuItem.Owner)
         d.ShowTaskbarToolStripMenuItem.PerformClick()
         Assert.True(d.Panel2.Visible)
         d.HideTaskbarToolStripMenuItem.PerformClick()
@@ -153,6 +155,9 @@ Public Class DesktopTests
     Public Sub EveryAppButtonAndMenuOpensItsForm()
         Dim d = OpenDesktop()
         d.Button20.PerformClick()
+        For Each menu In {d.FileToolStripMenuItem, d.HelpToolStripMenuItem, d.AppsToolStripMenuItem}
+            Assert.Same(d.MenuStrip1, menu.Owner)
+        Next
         Dim opens As Object() = {
             d.Button3, "Form2",
             d.NotePadToolStripMenuItem, "Form2",
