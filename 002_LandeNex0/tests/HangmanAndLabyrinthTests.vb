@@ -79,6 +79,13 @@ Public Class HangmanAndLabyrinthTests
         Assert.Equal("0", h.lblChances.Text)
     End Sub
 
+    ' The pointer is put on the point and the control told that it rests there, as Windows tells it after a pause.
+    Private Sub Hover(c As Control, p As Point)
+        Cursor.Position = c.PointToScreen(p)
+        DesktopTests.Wait(200)
+        GetType(Control).GetMethod("OnMouseHover", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     <Fact>
     Public Sub LabyrinthWallsDisableFinishStartEnablesItAndFinishWins()
         Dim d = DesktopTests.OpenDesktop()
@@ -88,11 +95,9 @@ Public Class HangmanAndLabyrinthTests
         m.Activate()
         m.Button2.PerformClick()
         Assert.False(m.Button2.Visible)
-        Cursor.Position = m.ShapeContainer1.PointToScreen(New Point(80, 417))
-        DesktopTests.Wait(1500)
+        Hover(m.ShapeContainer1, New Point(80, 417))
         Assert.False(m.Button1.Enabled)
-        Cursor.Position = m.Label1.PointToScreen(New Point(10, 6))
-        DesktopTests.Wait(1500)
+        Hover(m.Label1, New Point(10, 6))
         Assert.True(m.Button1.Enabled)
         Dim box As New Modal()
         m.Button1.PerformClick()
