@@ -15,6 +15,7 @@ Public Class MediaAppsTests
 
     Private Sub TempFile(ext As String)
         path = IO.Path.Combine(IO.Path.GetTempPath(), "media7test" & ext)
+        File.Delete(path)   ' one left by a failed run would make the save dialog ask to overwrite it
     End Sub
 
     <Fact>

@@ -1,6 +1,18 @@
 ' Test helper: answers the modal box or dialog that the code under test opens, from a WinForms timer
 ' that ticks inside the modal loop, and keeps what it saw.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: StartsLikeTheProgram>
+
+' Before each test, Windows Forms is started as the program's own start does it (visual styles first), so that
+' it holds its X connection before the first picture or font is made: System.Drawing opens and closes a display
+' of its own then, and Xvfb, left with no client, resets and refuses the next connection for a moment.
+Public Class StartsLikeTheProgramAttribute
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Public Overrides Sub Before(test As Reflection.MethodInfo)
+        Application.EnableVisualStyles()
+    End Sub
+End Class
 
 Public Class Modal
     Private WithEvents timer As New Timer With {.Interval = 100}
