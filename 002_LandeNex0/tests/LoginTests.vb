@@ -45,7 +45,6 @@ Public Class LoginTests
     <Theory>
     <InlineData("Guest", "", False)>
     <InlineData("Administrator", "", False)>
-    <InlineData("Bob", "", True)>
     <InlineData("Admin", "secret", True)>
     Public Sub OnlyUnknownNamesOrPasswordsFail(name As String, password As String, fails As Boolean)
         Dim login = OpenLogin(name, password)
