@@ -79,11 +79,10 @@ Public Class HangmanAndLabyrinthTests
         Assert.Equal("0", h.lblChances.Text)
     End Sub
 
-    ' The pointer is put on the point and the control told that it rests there, as Windows tells it after a pause.
-    Private Sub Hover(c As Control, p As Point)
+    ' The pointer is put on p in c, and c is told that it moved there, as the pointer's moves tell it.
+    Private Sub MoveTo(c As Control, p As Point)
         Cursor.Position = c.PointToScreen(p)
-        DesktopTests.Wait(200)
-        GetType(Control).GetMethod("OnMouseHover", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.None, 0, p.X, p.Y, 0)})
     End Sub
 
     <Fact>
@@ -95,9 +94,18 @@ Public Class HangmanAndLabyrinthTests
         m.Activate()
         m.Button2.PerformClick()
         Assert.False(m.Button2.Visible)
-        Hover(m.ShapeContainer1, New Point(80, 417))
+        ' The walls are scaled with the form: the Start label stays in the corridor between LineShape1 and LineShape2.
+        Assert.InRange(m.Label1.Top, m.LineShape1.Y1, m.LineShape2.Y1 - m.Label1.Height)
+        Dim rest = SystemInformation.MouseHoverTime + 300
+        MoveTo(m.ShapeContainer1, New Point(80, (m.LineShape1.Y1 + m.LineShape2.Y1) \ 2))
+        DesktopTests.Wait(rest)
+        Assert.True(m.Button1.Enabled)
+        MoveTo(m.ShapeContainer1, New Point(80, m.LineShape1.Y1))
+        DesktopTests.Wait(rest)
         Assert.False(m.Button1.Enabled)
-        Hover(m.Label1, New Point(10, 6))
+        ' Mono's own hover on a label is not waited for: the pointer is put there and the label told that it rests.
+        Cursor.Position = m.Label1.PointToScreen(New Point(10, 6))
+        GetType(Control).GetMethod("OnMouseHover", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.Label1, {EventArgs.Empty})
         Assert.True(m.Button1.Enabled)
         Dim box As New Modal()
         m.Button1.PerformClick()

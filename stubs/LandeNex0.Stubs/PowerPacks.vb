@@ -1,6 +1,6 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (line shapes and PrintForm), which is not to be had here.
-' ShapeContainer is a control that holds and draws its shapes; a LineShape is drawn as a line and
-' raises MouseHover when the pointer rests on it. PrintForm only keeps the members the designer sets.
+' ShapeContainer is a control that holds and draws its shapes and scales them with the form; a LineShape
+' is drawn as a line and raises MouseHover each time the pointer comes to rest on it. PrintForm only keeps the members the designer sets.
 Namespace Microsoft.VisualBasic.PowerPacks
 
     Public MustInherit Class Shape
@@ -9,6 +9,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Protected Friend MustOverride Function HitTest(p As Point) As Boolean
         Protected Friend MustOverride Sub Draw(g As Graphics)
+        Protected Friend MustOverride Sub Scale(factor As SizeF)
 
         Protected Friend Sub OnMouseHover(e As EventArgs)
             RaiseEvent MouseHover(Me, e)
@@ -34,11 +35,18 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Protected Friend Overrides Sub Draw(g As Graphics)
             g.DrawLine(Pens.Black, X1, Y1, X2, Y2)
         End Sub
+
+        Protected Friend Overrides Sub Scale(factor As SizeF)
+            X1 = CInt(X1 * factor.Width) : X2 = CInt(X2 * factor.Width)
+            Y1 = CInt(Y1 * factor.Height) : Y2 = CInt(Y2 * factor.Height)
+        End Sub
     End Class
 
     Public Class ShapeContainer
         Inherits Control
         Public ReadOnly Property Shapes As New ShapeCollection(Me)
+        ' Restarted on each move: when it fires, the pointer has rested for the system's hover time.
+        Private WithEvents hoverTimer As New Timer With {.Interval = SystemInformation.MouseHoverTime}
 
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor, True)
@@ -54,14 +62,27 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
             MyBase.OnMouseMove(e)
-            ResetMouseEventArgs()
+            hoverTimer.Stop()
+            hoverTimer.Start()
         End Sub
 
-        Protected Overrides Sub OnMouseHover(e As EventArgs)
-            MyBase.OnMouseHover(e)
+        Protected Overrides Sub OnMouseLeave(e As EventArgs)
+            MyBase.OnMouseLeave(e)
+            hoverTimer.Stop()
+        End Sub
+
+        Private Sub Rested(sender As Object, e As EventArgs) Handles hoverTimer.Tick
+            hoverTimer.Stop()
             Dim p As Point = PointToClient(Cursor.Position)
             For Each s As Shape In Shapes.ToArray()
-                If s.HitTest(p) Then s.OnMouseHover(e)
+                If s.HitTest(p) Then s.OnMouseHover(EventArgs.Empty)
+            Next
+        End Sub
+
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each s As Shape In Shapes
+                s.Scale(factor)
             Next
         End Sub
     End Class
