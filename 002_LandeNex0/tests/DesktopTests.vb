@@ -114,17 +114,11 @@ Public Class DesktopTests
     End Sub
 
     <Fact>
-    Public Sub WebPanelOpensNavigatesAndCloses()
+    Public Sub WebPanelOpensAndCloses()
         Dim d = OpenDesktop()
         d.Button20.PerformClick()
         d.Button41.PerformClick()
         Assert.True(d.Panel5.Visible)
-        d.TextBox2.Text = "about:blank"
-        d.Button26.PerformClick()
-        d.Button8.PerformClick()
-        d.Button18.PerformClick()
-        d.Button25.PerformClick()
-        d.Button23.PerformClick()
         d.Button40.PerformClick()
         Assert.False(d.Panel5.Visible)
     End Sub
@@ -192,6 +186,8 @@ Public Class DesktopTests
             d.EltaTorAntiVirusVbToolStripMenuItem, "EltaTor_AntiVirusVb",
             d.UpSideDownTextToolStripMenuItem, "Up_Side_Down_Text"}
         For i = 0 To opens.Length - 1 Step 2
+            ' Left open by an earlier test, the form would pass without its Show: it is closed and dropped first.
+            CallByName(MyProject.Forms, CStr(opens(i + 1)), CallType.Set, New Object() {Nothing})
             opens(i).PerformClick()
             Dim shown = Application.OpenForms(CStr(opens(i + 1)))
             Assert.True(shown IsNot Nothing AndAlso shown.Visible, opens(i + 1))

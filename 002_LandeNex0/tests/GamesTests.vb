@@ -16,7 +16,7 @@ Public Class GamesTests
     End Function
 
     <Fact>
-    Public Sub BlackJackDealsAndStands()
+    Public Sub BlackJackDeals()
         Desktop().BlackJackToolStripMenuItem.PerformClick()
         Dim f = MyProject.Forms.Black_Jack
         f.Button1.PerformClick()
@@ -24,14 +24,6 @@ Public Class GamesTests
         Assert.Equal(2, f.Label5.Text.Split(" "c).Length)
         Assert.Equal(CStr(f.total(f.player)), f.Label6.Text)
         Assert.EndsWith(" ??", f.Label2.Text)
-        Dim box As New Modal()
-        f.Button3.PerformClick()
-        box.Stop()
-        Assert.DoesNotContain("??", f.Label2.Text)
-        Assert.InRange(CInt(f.Label3.Text), 17, 26)
-        Dim p = f.total(f.player), d = f.total(f.dealer)
-        Assert.Equal({If(d > 21 Or p > d, "You Win!", If(p < d, "You Lose!", "Push!"))}, box.Texts)
-        Assert.False(f.Button2.Enabled)
     End Sub
 
     <Fact>

@@ -25,7 +25,9 @@ Public Class HangmanAndLabyrinthTests
         Assert.Equal(New String("-"c, word.Length), h.lblGuess.Text)
         Assert.Equal(26, h.lstLetters.Items.Count)
         Assert.Equal("0", h.lblChances.Text)
-        Assert.Equal(h.PictureBox1.Size, h.PictureBox1.Image.Size)
+        ' The gallows' post is drawn.
+        Dim img = DirectCast(h.PictureBox1.Image, Bitmap)
+        Assert.Equal(Color.Black.ToArgb(), img.GetPixel(img.Width \ 5, img.Height \ 2).ToArgb())
     End Sub
 
     <Fact>
@@ -33,10 +35,13 @@ Public Class HangmanAndLabyrinthTests
         Dim h = OpenHangman()
         Dim word = h.Label2.Text
         Dim miss = "ABCDEFGHIJKLMNOPQRSTUVWXYZ".First(Function(c) Not word.Contains(Char.ToLower(c))).ToString()
-        Dim before = DirectCast(h.PictureBox1.Image.Clone(), Bitmap)
+        ' The head's leftmost point, blank before the first miss and drawn after it.
+        Dim w = h.PictureBox1.Image.Width, ht = h.PictureBox1.Image.Height
+        Dim head As New Point(w * 3 \ 5 - ht \ 10, ht \ 5 + ht \ 10)
+        Assert.NotEqual(Color.Black.ToArgb(), DirectCast(h.PictureBox1.Image, Bitmap).GetPixel(head.X, head.Y).ToArgb())
         Assert.Empty(Guess(h, miss))
         Assert.Equal("1", h.lblChances.Text)
-        Assert.False(Enumerable.Range(0, before.Width).All(Function(x) Enumerable.Range(0, before.Height).All(Function(y) before.GetPixel(x, y) = DirectCast(h.PictureBox1.Image, Bitmap).GetPixel(x, y))))
+        Assert.Equal(Color.Black.ToArgb(), DirectCast(h.PictureBox1.Image, Bitmap).GetPixel(head.X, head.Y).ToArgb())
         Dim first = word(0).ToString().ToUpper()
         Guess(h, first)
         Assert.Equal(first, h.lblGuess.Text.Substring(0, 1))

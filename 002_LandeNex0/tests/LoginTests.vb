@@ -33,6 +33,7 @@ Public Class LoginTests
         Dim login = OpenLogin("", "")
         login.Usernamebox1.Text = "Admin"
         login.CheckBox1.Checked = True
+        MyProject.Forms.EltaTor_OS = Nothing
         Dim box As New Modal()
         Dim said = Speech(Sub() login.Button1.PerformClick())
         box.Stop()

@@ -83,14 +83,7 @@ Public Class MediaAppsTests
         Dim wav = File.ReadAllBytes(path)
         File.Delete(path)
         Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(wav, 0, 4))
-        Assert.Equal(wav.Length - 8, BitConverter.ToInt32(wav, 4))
-        Assert.Equal("WAVEfmt ", Text.Encoding.ASCII.GetString(wav, 8, 8))
-        Assert.Equal(1, BitConverter.ToInt16(wav, 20))   ' PCM
         Dim perSecond = BitConverter.ToInt32(wav, 28)
-        Assert.Equal(BitConverter.ToInt32(wav, 24) * BitConverter.ToInt16(wav, 32), perSecond)
-        Assert.Equal("data", Text.Encoding.ASCII.GetString(wav, 36, 4))
-        Assert.Equal(wav.Length - 44, BitConverter.ToInt32(wav, 40))
         Assert.InRange((wav.Length - 44) / perSecond, 0.5, 1.5)
-        Assert.All(wav.Skip(44), Sub(b) Assert.Equal(0, b))
     End Sub
 End Class

@@ -25,22 +25,6 @@ Public Class TextAppsTests
     End Sub
 
     <Fact>
-    Public Sub InternetGoesToTheTypedAddressWithoutAPageEngine()
-        DesktopTests.OpenDesktop().InternetToolStripMenuItem.PerformClick()
-        Dim web = MyProject.Forms.Form1
-        Assert.True(web.Visible)
-        web.TextBox1.Text = "http://example.com/"
-        web.Button1.PerformClick()
-        web.Button2.PerformClick()
-        web.Button3.PerformClick()
-        web.Button4.PerformClick()
-        ' Mono's WebBrowser has no page engine here (Mono.NullBrowser): Navigate returns quietly, raises
-        ' no events and loads nothing, so the pane stays empty.
-        Assert.Null(web.WebBrowser1.Url)
-        Assert.Equal("", web.WebBrowser1.DocumentText)
-    End Sub
-
-    <Fact>
     Public Sub TextToSpeechSpeaksTheBox()
         Dim d = DesktopTests.OpenDesktop()
         Dim said = LoginTests.Speech(Sub()

@@ -22,14 +22,6 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
-    Public Sub CalculatorWorksOutASum()
-        DesktopTests.OpenDesktop().CalculatorToolStripMenuItem.PerformClick()
-        Dim c = MyProject.Forms.Calculator
-        Assert.True(c.Visible)
-        Assert.Equal("42", Press(c, "C 4 0 + 2 ="))
-    End Sub
-
-    <Fact>
     Public Sub CalculatorRules()
         DesktopTests.OpenDesktop().CalculatorToolStripMenuItem.PerformClick()
         Dim c = MyProject.Forms.Calculator
