@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (line shapes and PrintForm), which is not to be had here.
 ' ShapeContainer is a control that holds and draws its shapes and scales them with the form; a LineShape
-' is drawn as a line and raises MouseHover each time the pointer comes to rest on it. PrintForm only keeps the members the designer sets.
+' is drawn as a line and raises MouseHover each time the pointer comes to rest on it. PrintForm only keeps
+' the members the designer sets.
 Namespace Microsoft.VisualBasic.PowerPacks
 
     Public MustInherit Class Shape
