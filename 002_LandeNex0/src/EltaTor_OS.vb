@@ -191,10 +191,10 @@ Public Class EltaTor_OS
 
     Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         ' OpenFileDialog1 is shared with the picture browsers, so the Title, Filter and FileName
-        ' they set carry over here. The dialog result is not read, so on cancel the player gets
-        ' whatever FileName held before, for example ".jpg" after a cancelled picture pick.
-        OpenFileDialog1.ShowDialog()
-        AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
+        ' they set carry over here. On cancel the player keeps what it had.
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            AxWindowsMediaPlayer1.URL = OpenFileDialog1.FileName
+        End If
 
     End Sub
 
@@ -208,8 +208,10 @@ Public Class EltaTor_OS
             OpenFileDialog1.Filter = "All Files |*.*"
             OpenFileDialog1.ShowDialog()
             ' Image.FromFile keeps the file open for as long as the Image lives, so the chosen
-            ' file stays locked while it is shown.
+            ' file stays locked while it is shown. The picture it replaces is disposed.
+            Dim old As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
+            If old IsNot Nothing Then old.Dispose()
         Catch ex As Exception
         End Try
 
@@ -236,7 +238,9 @@ Public Class EltaTor_OS
             OpenFileDialog1.FileName = ".jpg"
             OpenFileDialog1.Filter = "All Files |*.*"
             OpenFileDialog1.ShowDialog()
+            Dim old As Image = PictureBox2.Image
             PictureBox2.Image = Image.FromFile(OpenFileDialog1.FileName)
+            If old IsNot Nothing Then old.Dispose()
         Catch ex As Exception
         End Try
 
@@ -301,10 +305,10 @@ Public Class EltaTor_OS
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
-        ' On cancel, ColorDialog1.Color keeps its last value, which is black until a colour has
-        ' been chosen, and the sidebar still takes it.
-        ColorDialog1.ShowDialog()
-        Panel3.BackColor = ColorDialog1.Color
+        ' On cancel the sidebar keeps its colour.
+        If ColorDialog1.ShowDialog() = DialogResult.OK Then
+            Panel3.BackColor = ColorDialog1.Color
+        End If
 
     End Sub
 
@@ -501,7 +505,9 @@ Public Class EltaTor_OS
             OpenFileDialog1.FileName = ".jpg"
             OpenFileDialog1.Filter = "All Files |*.*"
             OpenFileDialog1.ShowDialog()
+            Dim old As Image = PictureBox2.Image
             PictureBox2.Image = Image.FromFile(OpenFileDialog1.FileName)
+            If old IsNot Nothing Then old.Dispose()
         Catch ex As Exception
         End Try
 

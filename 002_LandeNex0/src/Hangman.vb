@@ -95,7 +95,7 @@ Public Class Hangman
     End Sub
 
     Private Sub lstLetters_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstLetters.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter And btnGuess.Enabled Then
             btnGuess_Click(Nothing, Nothing)
         End If
     End Sub

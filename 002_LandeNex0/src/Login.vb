@@ -12,11 +12,11 @@ Public Class Login
 
 
         If Usernamebox1.Text = "Administrator" And Passwordbox1.Text = "" Then
-            'does nothing
+            Button4_Click(sender, e)
         ElseIf Usernamebox1.Text = "Guest" And Passwordbox1.Text = "" Then
-            'does nothing
+            Button4_Click(sender, e)
         ElseIf Usernamebox1.Text = "User" And Passwordbox1.Text = "" Then
-            'does nothing
+            Button4_Click(sender, e)
         ElseIf Usernamebox1.Text = "Admin" And Passwordbox1.Text = "" Then
             If CheckBox1.Checked = True Then
                 My.Settings.Username = Usernamebox1.Text

@@ -64,6 +64,14 @@ Public Class HangmanAndLabyrinthTests
         Next
         Assert.Equal({"You Lose! The Word Was: " & word.ToUpper()}, lost)
         Assert.False(h.btnGuess.Enabled)
+        ' Enter in the letter list guesses no more once the game is lost.
+        h.lstLetters.SelectedIndex = 0
+        Dim enter As New Modal()
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(h.lstLetters, {New KeyEventArgs(Keys.Enter)})
+        enter.Stop()
+        Assert.Empty(enter.Texts)
+        Assert.Equal("6", h.lblChances.Text)
+        Assert.Equal(21, h.lstLetters.Items.Count)
         h.btnGuess.Enabled = True
         h.lstLetters.SelectedIndex = -1
         Dim box As New Modal()

@@ -44,15 +44,18 @@ Public Class LoginTests
     End Sub
 
     <Theory>
-    <InlineData("Guest", "", False)>
-    <InlineData("Administrator", "", False)>
-    <InlineData("Admin", "secret", True)>
-    Public Sub OnlyUnknownNamesOrPasswordsFail(name As String, password As String, fails As Boolean)
+    <InlineData("Guest", "", "You Are Logged In")>
+    <InlineData("Administrator", "", "You Are Logged In")>
+    <InlineData("Admin", "secret", "Incorrect Username or Password")>
+    Public Sub ListedUsersLogInAndAWrongPasswordFails(name As String, password As String, shown As String)
         Dim login = OpenLogin(name, password)
+        MyProject.Forms.EltaTor_OS = Nothing
         Dim box As New Modal()
         Dim said = Speech(Sub() login.Button1.PerformClick())
         box.Stop()
-        Assert.Equal(If(fails, {"Incorrect Username or Password"}, {}), box.Texts)
+        Assert.Equal({shown}, box.Texts)
+        Dim fails = shown = "Incorrect Username or Password"
+        Assert.Equal(Not fails, MyProject.Forms.EltaTor_OS.Visible)
         Assert.Equal(fails, said.Contains("Your Username Or Password Is Incorrect"))
     End Sub
 
