@@ -7,7 +7,7 @@ namespace VMAPPSDKLib
     /// The GUID below is not the type library's: that value was not to be had here. Replace it with
     /// the IID the library registers for this interface before calling it through COM.
     /// </summary>
-    [ComImport, Guid("EF98D95A-52EB-4786-AFA9-991169587939"), TypeLibType(4160)]
+    [ComImport, Guid("EF98D95A-52EB-4786-AFA9-991169587939"), TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IVmappPropObj2
     {
         [DispId(3)]

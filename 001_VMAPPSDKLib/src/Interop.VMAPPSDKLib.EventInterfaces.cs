@@ -10,7 +10,7 @@ namespace VMAPPSDKLib
     /// _IMksCtlEvents Interface
     /// </summary>
     [Guid("E5BE93C5-C88F-4CAB-8133-3A65E439B3F5")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IMksCtlEvents
@@ -91,7 +91,7 @@ namespace VMAPPSDKLib
     /// _INavigationCtlEvents Interface
     /// </summary>
     [Guid("390E25B6-EA01-45F7-B62B-407E38BE32F9")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _INavigationCtlEvents
@@ -137,7 +137,7 @@ namespace VMAPPSDKLib
     /// _IProjCtlEvents Interface
     /// </summary>
     [Guid("7C4B2153-748C-43CD-B645-1F61D0BD5159")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IProjCtlEvents
@@ -185,7 +185,7 @@ namespace VMAPPSDKLib
     /// _IProjToolbarCtlEvents Interface
     /// </summary>
     [Guid("78787409-6B2A-441A-92D2-6DB462B5B1B6")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IProjToolbarCtlEvents
@@ -207,7 +207,7 @@ namespace VMAPPSDKLib
     /// _IQuickSwitchToolbarCtlEvents Interface
     /// </summary>
     [Guid("93619443-A626-47EF-953C-EDB122004506")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IQuickSwitchToolbarCtlEvents
@@ -229,7 +229,7 @@ namespace VMAPPSDKLib
     /// _ISnapshotToolbarCtlEvents Interface
     /// </summary>
     [Guid("D80A2E2E-21D4-49F0-AE1C-0AE19287E6A4")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _ISnapshotToolbarCtlEvents

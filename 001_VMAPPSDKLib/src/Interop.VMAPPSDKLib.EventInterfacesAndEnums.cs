@@ -17,7 +17,7 @@ namespace VMAPPSDKLib
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("A536560E-5C76-463E-B803-0D0D656EF954")]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface _IVMStatusbarCtlEvents
     {
@@ -31,7 +31,7 @@ namespace VMAPPSDKLib
     }
     
     [System.Runtime.InteropServices.GuidAttribute("D888B45F-C4BF-41C2-9C49-6D5F2BB4315C")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface _IVMSwitchCtlEvents
@@ -50,7 +50,7 @@ namespace VMAPPSDKLib
     }
     
     [System.Runtime.InteropServices.GuidAttribute("0613B532-BA6B-4565-88CF-3FB1E131D1BC")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface _IVMToolbarCtlEvents
@@ -74,7 +74,7 @@ namespace VMAPPSDKLib
     public delegate void _IVMToolbarCtlEvents_ButtonClickedEventHandler([System.Runtime.InteropServices.InAttribute()] int button);
     
     [System.Runtime.InteropServices.GuidAttribute("9813FDDD-9161-4D1E-B67B-558F38C4AF3F")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface _IViewToolbarCtlEvents
@@ -88,7 +88,7 @@ namespace VMAPPSDKLib
     public delegate void _IViewToolbarCtlEvents_ButtonClickedEventHandler([System.Runtime.InteropServices.InAttribute()] int button);
     
     [System.Runtime.InteropServices.GuidAttribute("F7998D89-E774-4F9E-AE31-0255D3817D77")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface _IVmdbTreeCtlEvents

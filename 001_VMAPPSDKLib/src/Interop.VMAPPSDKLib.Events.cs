@@ -4,7 +4,7 @@ namespace VMAPPSDKLib
     using System.Runtime.InteropServices;
 
     [Guid("D02907C8-5096-4718-88EA-E0C0D58634DF")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IPolicyCtlEvents
@@ -23,7 +23,7 @@ namespace VMAPPSDKLib
     }
 
     [Guid("3A60A95E-969F-4F50-AB2E-B51FA59EB777")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IRegVmsCtlEvents
@@ -46,7 +46,7 @@ namespace VMAPPSDKLib
     }
 
     [Guid("DEBE3E68-F405-485F-A477-914E4ECDEA69")]
-    [TypeLibType(4096)]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [ComImport()]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     public interface _IVMListCtlEvents

@@ -5,13 +5,12 @@ namespace VMAPPSDKLib {
     
     
     /// <summary>
-    /// 0x40 is TypeLibTypeFlags.FDual. The other interfaces use 0x1040, which also sets
-    /// FDispatchable.
+    /// Only FDual is set here. The other interfaces also set FDispatchable.
     /// </summary>
     [Guid("1BEEEC07-FD74-4DFF-85B1-8B164E44ACF3")]
     [InterfaceType(ComInterfaceType.InterfaceIsDual)]
     [ComImport()]
-    [TypeLibType(0x40)]
+    [TypeLibType(TypeLibTypeFlags.FDual)]
     public interface ICuiHelper {
         
         /// <summary>
@@ -44,7 +43,7 @@ namespace VMAPPSDKLib {
     [Guid("C17A4903-E945-4703-86E0-29C4609968FF")]
     [InterfaceType(ComInterfaceType.InterfaceIsDual)]
     [ComImport()]
-    [TypeLibType(0x40)]
+    [TypeLibType(TypeLibTypeFlags.FDual)]
     public interface ICuiTeamHelper {
         
         [DispId(1)]
@@ -74,7 +73,7 @@ namespace VMAPPSDKLib {
     /// </summary>
     [Guid("D90B0628-C67A-4944-AB5B-7AB5FD7618DB")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IHardwareCtl {
         
         /// <summary>
@@ -92,7 +91,7 @@ namespace VMAPPSDKLib {
     
     [Guid("508A6008-BD6A-4237-B9EF-0551469DCA21")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IHardwareCtlContainer {
         
         /// <summary>
@@ -106,7 +105,7 @@ namespace VMAPPSDKLib {
     
     [Guid("FE87A995-28C3-4184-A5FA-FEAE6C41B502")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IMksCtl {
         
         [DispId(7)]
@@ -124,7 +123,7 @@ namespace VMAPPSDKLib {
     
     [Guid("1230208F-04D6-42D8-AC9A-55EBDC0D799B")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface INavigationCtl {
         
         /// <summary>
@@ -165,7 +164,7 @@ namespace VMAPPSDKLib {
     
     [Guid("B976402C-A963-4113-8978-EA05DF59B5FC")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IPolicyCtl {
         
         [DispId(5)]
@@ -183,7 +182,7 @@ namespace VMAPPSDKLib {
     
     [Guid("7F60540E-FEC0-444E-875D-C35F8C280989")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IProjCtl {
         
         [DispId(3)]
@@ -193,7 +192,7 @@ namespace VMAPPSDKLib {
     
     [Guid("EB30342F-7FA5-42B3-921A-C851D10295F3")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IProjToolbarCtl {
         
         [DispId(5)]
@@ -203,7 +202,7 @@ namespace VMAPPSDKLib {
     
     [Guid("90299F87-2EF8-45D0-9EEA-0F214ABF573C")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IRegVmsCtl {
         
         [DispId(7)]
@@ -213,7 +212,7 @@ namespace VMAPPSDKLib {
     
     [Guid("59E7BA0B-CA37-499E-84D9-0C80DD4865F5")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface ISnapshotToolbarCtl {
         
         [DispId(6)]
@@ -256,7 +255,7 @@ namespace VMAPPSDKLib {
     
     [Guid("E460F057-240E-40F1-B548-5CC6A1AA87A7")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IVMEnumStrings : System.Collections.IEnumerable {
         
         /// <summary>
@@ -286,7 +285,7 @@ namespace VMAPPSDKLib {
     
     [Guid("F1C4477B-C357-488F-A965-355AAB458B29")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IVMListCtl {
         
         [DispId(7)]
@@ -304,7 +303,7 @@ namespace VMAPPSDKLib {
     
     [Guid("CE06BB6A-6E91-412C-94A2-591E284D13F2")]
     [ComImport()]
-    [TypeLibType(0x1040)]
+    [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
     public interface IVMToolbarCtl {
         
         [DispId(12)]

@@ -5,12 +5,12 @@ using System.Runtime.InteropServices;
 namespace VMAPPSDKLib
 {
 	/// <summary>
-	/// TypeLibType 4160 is the sum of the Dispatchable (4096) and Dual (64) flags, so this
-	/// interface can be called through its vtable or through IDispatch.
+	/// The Dispatchable and Dual flags together let this interface be called through its vtable
+	/// or through IDispatch.
 	/// </summary>
 	[ComImport]
 	[Guid("0D2B3C6C-156F-4ADD-BC02-18DED9A4ABEE")]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IVMWz
 	{
 		/// <summary>
@@ -75,7 +75,7 @@ namespace VMAPPSDKLib
 	}
 
 	[ComImport]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("87461DAB-60DE-49C8-AAC7-A5D8FC1EADDD")]
 	public interface IViewToolbarCtl
 	{
@@ -94,7 +94,7 @@ namespace VMAPPSDKLib
 
 	[Guid("5119AB89-B964-4916-9EE3-921FC6984863")]
 	[ComImport]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	public interface IVmappPropFrame
 	{
 		[DispId(1)]
@@ -131,7 +131,7 @@ namespace VMAPPSDKLib
 	}
 
 	[ComImport]
-	[TypeLibType(4160)]
+	[TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable)]
 	[Guid("82C5A726-BF8A-4FA7-8738-854D6CDDC75D")]
 	public interface IVmappPropPath
 	{
@@ -214,7 +214,7 @@ namespace VMAPPSDKLib
 	/// </summary>
 	[ComSourceInterfaces(typeof(_IMksCtlEvents))]
 	[ClassInterface(ClassInterfaceType.None)]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[Guid("A170CD00-5CE4-46D0-B013-E804FFD1D929")]
 	[ComImport]
 	public class MksCompatCtlClass : IMksCtl, MksCompatCtl, _IMksCtlEvents_Event
@@ -250,7 +250,7 @@ namespace VMAPPSDKLib
 	[Guid("EC24C86E-34DD-45F3-928D-ECB7C2B3AFB4")]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces(typeof(_IMksCtlEvents))]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ComImport]
 	public class MksCtlClass : IMksCtl, MksCtl, _IMksCtlEvents_Event
 	{
@@ -275,7 +275,7 @@ namespace VMAPPSDKLib
 	}
 
 	[Guid("F665FA34-EFA7-4DFF-BEE6-AD27FA396C2B")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ComSourceInterfaces(typeof(_INavigationCtlEvents))]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComImport]
@@ -323,7 +323,7 @@ namespace VMAPPSDKLib
 	}
 
 	[Guid("EDC2CFE2-97C9-41C3-80E9-9BB55B5A1ADE")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces(typeof(_IPolicyCtlEvents))]
 	[ComImport]
@@ -382,7 +382,7 @@ namespace VMAPPSDKLib
 	[Guid("18894A79-8648-437D-A291-F36AE8DAF993")]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces(typeof(_IProjCtlEvents))]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ComImport]
 	public class ProjCtlClass : IProjCtl, ProjCtl, _IProjCtlEvents_Event
 	{
@@ -397,7 +397,7 @@ namespace VMAPPSDKLib
 		public virtual extern event _IProjCtlEvents_RemoveProjMVMEventHandler RemoveProjMVM;
 	}
 
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces(typeof(_IProjToolbarCtlEvents))]
 	[Guid("6F0C6A28-9D98-4B7A-905B-BACB44914582")]
@@ -411,7 +411,7 @@ namespace VMAPPSDKLib
 		public virtual extern event _IProjToolbarCtlEvents_ButtonClickedEventHandler ButtonClicked;
 	}
 
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ComSourceInterfaces(typeof(_IRegVmsCtlEvents))]
 	[ClassInterface(ClassInterfaceType.None)]
 	[Guid("6BC34D15-EE92-46B3-8C6A-03DE589AB727")]
