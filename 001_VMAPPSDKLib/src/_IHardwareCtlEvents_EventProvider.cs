@@ -28,8 +28,8 @@ namespace VMAPPSDKLib {
         /// and the next add tries again.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid tmp2 = new Guid(new byte[] {
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventGuid = new Guid(new byte[] {
                         164,
                         14,
                         216,
@@ -46,8 +46,8 @@ namespace VMAPPSDKLib {
                         172,
                         154,
                         146});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp2, out tmp);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmp));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventGuid, out connectionPoint);
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new ArrayList();
         }
         
@@ -56,8 +56,8 @@ namespace VMAPPSDKLib {
         /// connects twice, and it takes two removes to detach it.
         /// </summary>
         public void add_OnItemChanging(_IHardwareCtlEvents_OnItemChangingEventHandler value) {
-            _IHardwareCtlEvents_SinkHelper _IHardwareCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IHardwareCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             // Every add and remove locks this instance, so the connection point and the sink list
             // change together.
             System.Threading.Monitor.Enter(this);
@@ -65,15 +65,15 @@ namespace VMAPPSDKLib {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IHardwareCtlEvents_SinkHelper = new _IHardwareCtlEvents_SinkHelper();
-                tmp = 0;
+                sinkHelper = new _IHardwareCtlEvents_SinkHelper();
+                cookie = 0;
                 // If Advise throws, the sink never reaches the list, so no stale cookie is kept.
-                this.m_ConnectionPoint.Advise(_IHardwareCtlEvents_SinkHelper, out tmp);
-                _IHardwareCtlEvents_SinkHelper.m_dwCookie = tmp;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 // This is set after Advise, so an event raised in between finds a null delegate
                 // and is dropped.
-                _IHardwareCtlEvents_SinkHelper.m_OnItemChangingDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IHardwareCtlEvents_SinkHelper);
+                sinkHelper.m_OnItemChangingDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -86,26 +86,26 @@ namespace VMAPPSDKLib {
         /// nothing.
         /// </summary>
         public void remove_OnItemChanging(_IHardwareCtlEvents_OnItemChangingEventHandler value) {
-            _IHardwareCtlEvents_SinkHelper _IHardwareCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IHardwareCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IHardwareCtlEvents_SinkHelper = ((_IHardwareCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
+                            sinkHelper = ((_IHardwareCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                             // Sinks created for the other two events hold null here and are
                             // skipped.
-                            if (((_IHardwareCtlEvents_SinkHelper.m_OnItemChangingDelegate != null) 
-                                        && _IHardwareCtlEvents_SinkHelper.m_OnItemChangingDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IHardwareCtlEvents_SinkHelper.m_dwCookie);
-                                // num is the count before RemoveAt, so a value above 1 means other
+                            if (((sinkHelper.m_OnItemChangingDelegate != null) 
+                                        && sinkHelper.m_OnItemChangingDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                // count was read before RemoveAt, so a value above 1 means other
                                 // sinks still use the connection.
-                                if ((num > 1)) {
+                                if ((count > 1)) {
                                     break;
                                 }
                                 // The last sink is gone, so release the connection point and drop
@@ -115,9 +115,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -130,19 +130,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_OnItemChanging, but this stores the double-click handler.
         /// </summary>
         public void add_OnDblClick(_IHardwareCtlEvents_OnDblClickEventHandler value) {
-            _IHardwareCtlEvents_SinkHelper _IHardwareCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IHardwareCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IHardwareCtlEvents_SinkHelper = new _IHardwareCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_IHardwareCtlEvents_SinkHelper, out tmp);
-                _IHardwareCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _IHardwareCtlEvents_SinkHelper.m_OnDblClickDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IHardwareCtlEvents_SinkHelper);
+                sinkHelper = new _IHardwareCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnDblClickDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -153,22 +153,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_OnItemChanging.
         /// </summary>
         public void remove_OnDblClick(_IHardwareCtlEvents_OnDblClickEventHandler value) {
-            _IHardwareCtlEvents_SinkHelper _IHardwareCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IHardwareCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IHardwareCtlEvents_SinkHelper = ((_IHardwareCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_IHardwareCtlEvents_SinkHelper.m_OnDblClickDelegate != null) 
-                                        && _IHardwareCtlEvents_SinkHelper.m_OnDblClickDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IHardwareCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_IHardwareCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_OnDblClickDelegate != null) 
+                                        && sinkHelper.m_OnDblClickDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -176,9 +176,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -191,19 +191,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_OnItemChanging. The four context-menu arguments reach value unchanged.
         /// </summary>
         public void add_InitContextMenu(_IHardwareCtlEvents_InitContextMenuEventHandler value) {
-            _IHardwareCtlEvents_SinkHelper _IHardwareCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IHardwareCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IHardwareCtlEvents_SinkHelper = new _IHardwareCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_IHardwareCtlEvents_SinkHelper, out tmp);
-                _IHardwareCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _IHardwareCtlEvents_SinkHelper.m_InitContextMenuDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IHardwareCtlEvents_SinkHelper);
+                sinkHelper = new _IHardwareCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_InitContextMenuDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -214,22 +214,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_OnItemChanging.
         /// </summary>
         public void remove_InitContextMenu(_IHardwareCtlEvents_InitContextMenuEventHandler value) {
-            _IHardwareCtlEvents_SinkHelper _IHardwareCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IHardwareCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IHardwareCtlEvents_SinkHelper = ((_IHardwareCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_IHardwareCtlEvents_SinkHelper.m_InitContextMenuDelegate != null) 
-                                        && _IHardwareCtlEvents_SinkHelper.m_InitContextMenuDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IHardwareCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_IHardwareCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_InitContextMenuDelegate != null) 
+                                        && sinkHelper.m_InitContextMenuDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -237,9 +237,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }

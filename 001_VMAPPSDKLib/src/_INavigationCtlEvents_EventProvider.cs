@@ -28,8 +28,8 @@ namespace VMAPPSDKLib {
         /// FindConnectionPoint throws and both fields keep their old values.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid tmp2 = new Guid(new byte[] {
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventGuid = new Guid(new byte[] {
                         182,
                         37,
                         14,
@@ -46,8 +46,8 @@ namespace VMAPPSDKLib {
                         190,
                         50,
                         249});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp2, out tmp);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmp));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventGuid, out connectionPoint);
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new ArrayList();
         }
         
@@ -56,24 +56,24 @@ namespace VMAPPSDKLib {
         /// and each one fires.
         /// </summary>
         public void add_OnSelChanging(_INavigationCtlEvents_OnSelChangingEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             // The lock on this serialises every add and remove on this provider.
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _INavigationCtlEvents_SinkHelper = new _INavigationCtlEvents_SinkHelper();
-                tmp = 0;
+                sinkHelper = new _INavigationCtlEvents_SinkHelper();
+                cookie = 0;
                 // If Advise throws, the sink is not listed, and the lock is still released by
                 // finally.
-                this.m_ConnectionPoint.Advise(_INavigationCtlEvents_SinkHelper, out tmp);
-                _INavigationCtlEvents_SinkHelper.m_dwCookie = tmp;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 // The delegate is stored after Advise, so an event arriving between the two is
                 // dropped.
-                _INavigationCtlEvents_SinkHelper.m_OnSelChangingDelegate = value;
-                this.m_aEventSinkHelpers.Add(_INavigationCtlEvents_SinkHelper);
+                sinkHelper.m_OnSelChangingDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -86,26 +86,26 @@ namespace VMAPPSDKLib {
         /// is.
         /// </summary>
         public void remove_OnSelChanging(_INavigationCtlEvents_OnSelChangingEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _INavigationCtlEvents_SinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
+                            sinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                             // Sinks made for other navigation events have null here and never
                             // match.
-                            if (((_INavigationCtlEvents_SinkHelper.m_OnSelChangingDelegate != null) 
-                                        && _INavigationCtlEvents_SinkHelper.m_OnSelChangingDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_INavigationCtlEvents_SinkHelper.m_dwCookie);
-                                // num was read before RemoveAt. More than 1 means the connection
+                            if (((sinkHelper.m_OnSelChangingDelegate != null) 
+                                        && sinkHelper.m_OnSelChangingDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                // count was read before RemoveAt. More than 1 means the connection
                                 // still serves other sinks.
-                                if ((num > 1)) {
+                                if ((count > 1)) {
                                     break;
                                 }
                                 // This was the only sink, so release the connection point and null
@@ -115,9 +115,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -130,21 +130,21 @@ namespace VMAPPSDKLib {
         /// Same steps as add_OnSelChanging, for the selection-changed handler.
         /// </summary>
         public void add_OnSelChanged(_INavigationCtlEvents_OnSelChangedEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _INavigationCtlEvents_SinkHelper = new _INavigationCtlEvents_SinkHelper();
-                tmp = 0;
+                sinkHelper = new _INavigationCtlEvents_SinkHelper();
+                cookie = 0;
                 // Each Advise yields its own cookie. It is stored on the sink so that removal can
                 // unadvise exactly this one.
-                this.m_ConnectionPoint.Advise(_INavigationCtlEvents_SinkHelper, out tmp);
-                _INavigationCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _INavigationCtlEvents_SinkHelper.m_OnSelChangedDelegate = value;
-                this.m_aEventSinkHelpers.Add(_INavigationCtlEvents_SinkHelper);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnSelChangedDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -155,22 +155,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_OnSelChanging.
         /// </summary>
         public void remove_OnSelChanged(_INavigationCtlEvents_OnSelChangedEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _INavigationCtlEvents_SinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_INavigationCtlEvents_SinkHelper.m_OnSelChangedDelegate != null) 
-                                        && _INavigationCtlEvents_SinkHelper.m_OnSelChangedDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_INavigationCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_OnSelChangedDelegate != null) 
+                                        && sinkHelper.m_OnSelChangedDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -178,9 +178,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -193,19 +193,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_OnSelChanging, for the page-added handler.
         /// </summary>
         public void add_OnAddPage(_INavigationCtlEvents_OnAddPageEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _INavigationCtlEvents_SinkHelper = new _INavigationCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_INavigationCtlEvents_SinkHelper, out tmp);
-                _INavigationCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _INavigationCtlEvents_SinkHelper.m_OnAddPageDelegate = value;
-                this.m_aEventSinkHelpers.Add(_INavigationCtlEvents_SinkHelper);
+                sinkHelper = new _INavigationCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnAddPageDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -216,22 +216,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_OnSelChanging. Only one sink goes per call.
         /// </summary>
         public void remove_OnAddPage(_INavigationCtlEvents_OnAddPageEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _INavigationCtlEvents_SinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_INavigationCtlEvents_SinkHelper.m_OnAddPageDelegate != null) 
-                                        && _INavigationCtlEvents_SinkHelper.m_OnAddPageDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_INavigationCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_OnAddPageDelegate != null) 
+                                        && sinkHelper.m_OnAddPageDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -239,9 +239,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -254,19 +254,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_OnSelChanging, for the page-removed handler.
         /// </summary>
         public void add_OnRemovePage(_INavigationCtlEvents_OnRemovePageEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _INavigationCtlEvents_SinkHelper = new _INavigationCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_INavigationCtlEvents_SinkHelper, out tmp);
-                _INavigationCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _INavigationCtlEvents_SinkHelper.m_OnRemovePageDelegate = value;
-                this.m_aEventSinkHelpers.Add(_INavigationCtlEvents_SinkHelper);
+                sinkHelper = new _INavigationCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_OnRemovePageDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -277,22 +277,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_OnSelChanging.
         /// </summary>
         public void remove_OnRemovePage(_INavigationCtlEvents_OnRemovePageEventHandler value) {
-            _INavigationCtlEvents_SinkHelper _INavigationCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _INavigationCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _INavigationCtlEvents_SinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_INavigationCtlEvents_SinkHelper.m_OnRemovePageDelegate != null) 
-                                        && _INavigationCtlEvents_SinkHelper.m_OnRemovePageDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_INavigationCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_INavigationCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_OnRemovePageDelegate != null) 
+                                        && sinkHelper.m_OnRemovePageDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -300,9 +300,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }

@@ -25,7 +25,7 @@ namespace VMAPPSDKLib
 			Guid eventsGuid = new Guid("d02907c8-5096-4718-88ea-e0c0d58634df");
 			m_ConnectionPointContainer.FindConnectionPoint(
 				ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+			m_ConnectionPoint = connectionPoint;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		#endregion

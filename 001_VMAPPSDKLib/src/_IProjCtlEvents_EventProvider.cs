@@ -18,7 +18,7 @@ namespace VMAPPSDKLib
 			Guid eventsGuid = new Guid("7c4b2153-748c-43cd-b645-1f61d0bd5159");
 			m_ConnectionPointContainer.FindConnectionPoint(
 				ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+			m_ConnectionPoint = connectionPoint;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		#endregion

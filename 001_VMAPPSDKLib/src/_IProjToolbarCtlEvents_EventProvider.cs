@@ -26,7 +26,7 @@ namespace VMAPPSDKLib
 			Guid eventsGuid = new Guid("78787409-6b2a-441a-92d2-6db462b5b1b6");
 			m_ConnectionPointContainer.FindConnectionPoint(
 				ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+			m_ConnectionPoint = connectionPoint;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		#endregion

@@ -27,8 +27,8 @@ namespace VMAPPSDKLib {
         /// m_ConnectionPoint null.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            Guid tmp2 = new Guid(new byte[] {
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+            Guid eventGuid = new Guid(new byte[] {
                         94,
                         169,
                         96,
@@ -45,8 +45,8 @@ namespace VMAPPSDKLib {
                         158,
                         183,
                         119});
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp2, out tmp);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.ComTypes.IConnectionPoint)(tmp));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref eventGuid, out connectionPoint);
+            this.m_ConnectionPoint = connectionPoint;
             this.m_aEventSinkHelpers = new ArrayList();
         }
         
@@ -55,8 +55,8 @@ namespace VMAPPSDKLib {
         /// runs twice per event and needs two removes.
         /// </summary>
         public void add_BrowseVM(_IRegVmsCtlEvents_BrowseVMEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             // Locks this instance, so concurrent adds and removes cannot corrupt the list or the
             // connection point.
             System.Threading.Monitor.Enter(this);
@@ -64,15 +64,15 @@ namespace VMAPPSDKLib {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IRegVmsCtlEvents_SinkHelper = new _IRegVmsCtlEvents_SinkHelper();
-                tmp = 0;
+                sinkHelper = new _IRegVmsCtlEvents_SinkHelper();
+                cookie = 0;
                 // If Advise throws, the sink is never listed, so removal will not try to unadvise
                 // it.
-                this.m_ConnectionPoint.Advise(_IRegVmsCtlEvents_SinkHelper, out tmp);
-                _IRegVmsCtlEvents_SinkHelper.m_dwCookie = tmp;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
                 // The delegate is assigned after Advise, so an event raised in between is dropped.
-                _IRegVmsCtlEvents_SinkHelper.m_BrowseVMDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IRegVmsCtlEvents_SinkHelper);
+                sinkHelper.m_BrowseVMDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -84,26 +84,26 @@ namespace VMAPPSDKLib {
         /// and stops there. A handler that was never added, or a call before any add, does nothing.
         /// </summary>
         public void remove_BrowseVM(_IRegVmsCtlEvents_BrowseVMEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IRegVmsCtlEvents_SinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
+                            sinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
                             // Sinks created for the other three events hold null here and are
                             // skipped.
-                            if (((_IRegVmsCtlEvents_SinkHelper.m_BrowseVMDelegate != null) 
-                                        && _IRegVmsCtlEvents_SinkHelper.m_BrowseVMDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IRegVmsCtlEvents_SinkHelper.m_dwCookie);
-                                // num counts the sinks before RemoveAt. Above 1 means others still
+                            if (((sinkHelper.m_BrowseVMDelegate != null) 
+                                        && sinkHelper.m_BrowseVMDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                // count holds the sinks before RemoveAt. Above 1 means others still
                                 // share the connection.
-                                if ((num > 1)) {
+                                if ((count > 1)) {
                                     break;
                                 }
                                 // The last sink is gone, so release the connection point and drop
@@ -113,9 +113,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -128,19 +128,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_BrowseVM, for the button-click handler.
         /// </summary>
         public void add_RegVmsButtonClicked(_IRegVmsCtlEvents_RegVmsButtonClickedEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IRegVmsCtlEvents_SinkHelper = new _IRegVmsCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_IRegVmsCtlEvents_SinkHelper, out tmp);
-                _IRegVmsCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _IRegVmsCtlEvents_SinkHelper.m_RegVmsButtonClickedDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IRegVmsCtlEvents_SinkHelper);
+                sinkHelper = new _IRegVmsCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_RegVmsButtonClickedDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -151,22 +151,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_BrowseVM.
         /// </summary>
         public void remove_RegVmsButtonClicked(_IRegVmsCtlEvents_RegVmsButtonClickedEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IRegVmsCtlEvents_SinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_IRegVmsCtlEvents_SinkHelper.m_RegVmsButtonClickedDelegate != null) 
-                                        && _IRegVmsCtlEvents_SinkHelper.m_RegVmsButtonClickedDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IRegVmsCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_RegVmsButtonClickedDelegate != null) 
+                                        && sinkHelper.m_RegVmsButtonClickedDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -174,9 +174,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -189,19 +189,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_BrowseVM, for the status handler.
         /// </summary>
         public void add_WatchReqStatus(_IRegVmsCtlEvents_WatchReqStatusEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IRegVmsCtlEvents_SinkHelper = new _IRegVmsCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_IRegVmsCtlEvents_SinkHelper, out tmp);
-                _IRegVmsCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _IRegVmsCtlEvents_SinkHelper.m_WatchReqStatusDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IRegVmsCtlEvents_SinkHelper);
+                sinkHelper = new _IRegVmsCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_WatchReqStatusDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -212,22 +212,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_BrowseVM.
         /// </summary>
         public void remove_WatchReqStatus(_IRegVmsCtlEvents_WatchReqStatusEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IRegVmsCtlEvents_SinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_IRegVmsCtlEvents_SinkHelper.m_WatchReqStatusDelegate != null) 
-                                        && _IRegVmsCtlEvents_SinkHelper.m_WatchReqStatusDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IRegVmsCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_WatchReqStatusDelegate != null) 
+                                        && sinkHelper.m_WatchReqStatusDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -235,9 +235,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }
@@ -250,19 +250,19 @@ namespace VMAPPSDKLib {
         /// Same steps as add_BrowseVM, for the context-menu handler.
         /// </summary>
         public void add_InitContextMenu(_IRegVmsCtlEvents_InitContextMenuEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int tmp = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int cookie = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_ConnectionPoint == null)) {
                     this.Init();
                 }
-                _IRegVmsCtlEvents_SinkHelper = new _IRegVmsCtlEvents_SinkHelper();
-                tmp = 0;
-                this.m_ConnectionPoint.Advise(_IRegVmsCtlEvents_SinkHelper, out tmp);
-                _IRegVmsCtlEvents_SinkHelper.m_dwCookie = tmp;
-                _IRegVmsCtlEvents_SinkHelper.m_InitContextMenuDelegate = value;
-                this.m_aEventSinkHelpers.Add(_IRegVmsCtlEvents_SinkHelper);
+                sinkHelper = new _IRegVmsCtlEvents_SinkHelper();
+                cookie = 0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+                sinkHelper.m_dwCookie = cookie;
+                sinkHelper.m_InitContextMenuDelegate = value;
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -273,22 +273,22 @@ namespace VMAPPSDKLib {
         /// Same matching and teardown as remove_BrowseVM.
         /// </summary>
         public void remove_InitContextMenu(_IRegVmsCtlEvents_InitContextMenuEventHandler value) {
-            _IRegVmsCtlEvents_SinkHelper _IRegVmsCtlEvents_SinkHelper = null;
-            int num = 0;
-            int num2 = 0;
+            _IRegVmsCtlEvents_SinkHelper sinkHelper = null;
+            int count = 0;
+            int i = 0;
             System.Threading.Monitor.Enter(this);
             try {
                 if ((this.m_aEventSinkHelpers != null)) {
-                    num = this.m_aEventSinkHelpers.Count;
-                    num2 = 0;
-                    if ((num2 < num)) {
+                    count = this.m_aEventSinkHelpers.Count;
+                    i = 0;
+                    if ((i < count)) {
                         do {
-                            _IRegVmsCtlEvents_SinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[num2]));
-                            if (((_IRegVmsCtlEvents_SinkHelper.m_InitContextMenuDelegate != null) 
-                                        && _IRegVmsCtlEvents_SinkHelper.m_InitContextMenuDelegate.Equals(value))) {
-                                this.m_aEventSinkHelpers.RemoveAt(num2);
-                                this.m_ConnectionPoint.Unadvise(_IRegVmsCtlEvents_SinkHelper.m_dwCookie);
-                                if ((num > 1)) {
+                            sinkHelper = ((_IRegVmsCtlEvents_SinkHelper)(this.m_aEventSinkHelpers[i]));
+                            if (((sinkHelper.m_InitContextMenuDelegate != null) 
+                                        && sinkHelper.m_InitContextMenuDelegate.Equals(value))) {
+                                this.m_aEventSinkHelpers.RemoveAt(i);
+                                this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                                if ((count > 1)) {
                                     break;
                                 }
                                 Marshal.ReleaseComObject(this.m_ConnectionPoint);
@@ -296,9 +296,9 @@ namespace VMAPPSDKLib {
                                 this.m_aEventSinkHelpers = null;
                                 break;
                             }
-                            num2 = (num2 + 1);
+                            i = (i + 1);
                         }
-                        while ((num2 < num));
+                        while ((i < count));
                     }
                 }
             }

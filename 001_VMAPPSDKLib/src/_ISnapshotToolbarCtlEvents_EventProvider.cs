@@ -18,7 +18,7 @@ namespace VMAPPSDKLib
 			Guid eventsGuid = new Guid("d80a2e2e-21d4-49f0-ae1c-0ae19287e6a4");
 			m_ConnectionPointContainer.FindConnectionPoint(
 				ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+			m_ConnectionPoint = connectionPoint;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		#endregion

@@ -40,7 +40,7 @@ namespace VMAPPSDKLib
             Guid gid = new Guid(new byte[]{0x68, 0x3E, 0xBE, 0xDE, 0x05, 0xF4, 0x5F, 0x48, 0xA4, 0x77, 0x91, 0x4E, 0x4E, 0xCD, 0xEA, 0x69});
             this.m_ConnectionPointContainer.FindConnectionPoint(
                 ref gid, out pCP);
-            this.m_ConnectionPoint = (IConnectionPoint)pCP;
+            this.m_ConnectionPoint = pCP;
             // Init only runs while the connection point is null, and the shown code nulls it
             // together with this list, so no live helper is dropped here.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();

@@ -18,7 +18,7 @@ namespace VMAPPSDKLib
 			Guid eventsGuid = new Guid("0613b532-ba6b-4565-88cf-3fb1e131d1bc");
 			m_ConnectionPointContainer.FindConnectionPoint(
 				ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+			m_ConnectionPoint = connectionPoint;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		#endregion

@@ -26,7 +26,7 @@ namespace VMAPPSDKLib
 			Guid eventsGuid = new Guid("9813fddd-9161-4d1e-b67b-558f38c4af3f");
 			m_ConnectionPointContainer.FindConnectionPoint(
 				ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)connectionPoint;
+			m_ConnectionPoint = connectionPoint;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		#endregion
