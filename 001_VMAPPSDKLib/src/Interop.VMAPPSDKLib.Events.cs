@@ -38,11 +38,11 @@ namespace VMAPPSDKLib
 
         [DispId(3)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        void WatchReqStatus([In, MarshalAs(UnmanagedType.BStr)] string a);
+        void WatchReqStatus([In, MarshalAs(UnmanagedType.BStr)] string ReqPath);
 
         [DispId(4)]
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
-        void InitContextMenu([In] int a, [In] int b, [In, MarshalAs(UnmanagedType.BStr)] string c, [In] int d);
+        void InitContextMenu([In] int x, [In] int y, [In, MarshalAs(UnmanagedType.BStr)] string objPath, [In] int MenuType);
     }
 
     [Guid("DEBE3E68-F405-485F-A477-914E4ECDEA69")]
@@ -125,10 +125,10 @@ namespace VMAPPSDKLib
     public delegate void _IRegVmsCtlEvents_RegVmsButtonClickedEventHandler([In] int a, [In, MarshalAs(UnmanagedType.BStr)] string b);
 
     [ComVisible(false)]
-    public delegate void _IRegVmsCtlEvents_WatchReqStatusEventHandler([In, MarshalAs(UnmanagedType.BStr)] string a);
+    public delegate void _IRegVmsCtlEvents_WatchReqStatusEventHandler([In, MarshalAs(UnmanagedType.BStr)] string ReqPath);
 
     [ComVisible(false)]
-    public delegate void _IRegVmsCtlEvents_InitContextMenuEventHandler([In] int a, [In] int b, [In, MarshalAs(UnmanagedType.BStr)] string c, [In] int d);
+    public delegate void _IRegVmsCtlEvents_InitContextMenuEventHandler([In] int x, [In] int y, [In, MarshalAs(UnmanagedType.BStr)] string objPath, [In] int MenuType);
 
     [ComVisible(false)]
     public delegate void _IVMListCtlEvents_BrowseVMEventHandler([In, MarshalAs(UnmanagedType.BStr)] string appname, [In, MarshalAs(UnmanagedType.BStr)] string configid, [In, MarshalAs(UnmanagedType.BStr)] string filter, [In, MarshalAs(UnmanagedType.BStr)] string configpath, [In] int ConfigRequired, [In, Out] [MarshalAs(UnmanagedType.BStr)] ref string ConfigId, [In, Out] ref int pOK);

@@ -192,21 +192,21 @@ namespace VMAPPSDKLib
                 m_InputGrabChangedDelegate();
         }
         /// <summary>
-        /// ExtendedCode and RetVal are passed by reference, so values the handler writes go back to
-        /// the server. With no handler they return unchanged.
+        /// suppress and choice are passed by reference, so values the handler writes go back to the
+        /// server. With no handler they return unchanged.
         /// </summary>
-        public void Msg(string Ctl, string Reason, string BodyText, VMEnumStrings ButtonType, int DefaultButton, int PrivsFlags, ref int ExtendedCode, ref int RetVal)
+        public void Msg(string text, string msgType, string choiceType, VMEnumStrings choices, int defaultChoice, int cancelChoice, ref int suppress, ref int choice)
         {
             if (m_MsgDelegate != null)
-                m_MsgDelegate(Ctl, Reason, BodyText, ButtonType, DefaultButton, PrivsFlags, ref ExtendedCode, ref RetVal);
+                m_MsgDelegate(text, msgType, choiceType, choices, defaultChoice, cancelChoice, ref suppress, ref choice);
         }
         /// <summary>
-        /// Forwards the menu handle, first command ID, menu name and flags unchanged.
+        /// Forwards the position, VM path and menu type unchanged.
         /// </summary>
-        public void InitContextMenu(int MenuHandle, int FirstID, string MenuName, int Flags)
+        public void InitContextMenu(int x, int y, string VmPath, int MenuType)
         {
             if (m_InitContextMenuDelegate != null)
-                m_InitContextMenuDelegate(MenuHandle, FirstID, MenuName, Flags);
+                m_InitContextMenuDelegate(x, y, VmPath, MenuType);
         }
         public void EnterMultiMKSSplitterMoved()
         {
@@ -703,10 +703,10 @@ namespace VMAPPSDKLib
             if (m_ButtonClickedDelegate != null)
                 m_ButtonClickedDelegate(VMPath, ButtonIndex);
         }
-        public void InitContextMenu(int MenuHandle, int FirstID, string MenuName, int Flags)
+        public void InitContextMenu(int x, int y, string objPath, int MenuType)
         {
             if (m_InitContextMenuDelegate != null)
-                m_InitContextMenuDelegate(MenuHandle, FirstID, MenuName, Flags);
+                m_InitContextMenuDelegate(x, y, objPath, MenuType);
         }
         /// <summary>
         /// Both delegates start null, so events with no handler are dropped.

@@ -33,9 +33,9 @@ namespace VMAPPSDKLib {
             }
         }
 
-        public void InitContextMenu(int a, int b, string c, int d) {
+        public void InitContextMenu(int x, int y, string objPath, int MenuType) {
             if ((this.m_InitContextMenuDelegate != null)) {
-                this.m_InitContextMenuDelegate(a, b, c, d);
+                this.m_InitContextMenuDelegate(x, y, objPath, MenuType);
             }
         }
         

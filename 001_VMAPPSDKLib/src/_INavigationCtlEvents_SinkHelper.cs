@@ -24,30 +24,30 @@ namespace VMAPPSDKLib {
         public int m_dwCookie;
 
         /// <summary>
-        /// d is passed by ref, so a value the handler writes goes back to the control. With no
-        /// handler, d returns as it came.
+        /// allow is passed by ref, so a value the handler writes goes back to the control. With no
+        /// handler, allow returns as it came.
         /// </summary>
-        public void OnSelChanging(int a, object b, int c, ref int d) {
+        public void OnSelChanging(int linkID, object page, int force, ref int allow) {
             if ((this.m_OnSelChangingDelegate != null)) {
-                this.m_OnSelChangingDelegate(a, b, c, ref d);
+                this.m_OnSelChangingDelegate(linkID, page, force, ref allow);
             }
         }
 
-        public void OnSelChanged(int a, object b) {
+        public void OnSelChanged(int linkID, object page) {
             if ((this.m_OnSelChangedDelegate != null)) {
-                this.m_OnSelChangedDelegate(a, b);
+                this.m_OnSelChangedDelegate(linkID, page);
             }
         }
 
-        public void OnAddPage(int a, object b) {
+        public void OnAddPage(int linkID, object page) {
             if ((this.m_OnAddPageDelegate != null)) {
-                this.m_OnAddPageDelegate(a, b);
+                this.m_OnAddPageDelegate(linkID, page);
             }
         }
 
-        public void OnRemovePage(int a, object b) {
+        public void OnRemovePage(int linkID, object page) {
             if ((this.m_OnRemovePageDelegate != null)) {
-                this.m_OnRemovePageDelegate(a, b);
+                this.m_OnRemovePageDelegate(linkID, page);
             }
         }
         

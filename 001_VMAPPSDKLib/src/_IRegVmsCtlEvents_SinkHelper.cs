@@ -39,15 +39,15 @@ namespace VMAPPSDKLib {
             }
         }
 
-        public void WatchReqStatus(string a) {
+        public void WatchReqStatus(string ReqPath) {
             if ((this.m_WatchReqStatusDelegate != null)) {
-                this.m_WatchReqStatusDelegate(a);
+                this.m_WatchReqStatusDelegate(ReqPath);
             }
         }
 
-        public void InitContextMenu(int a, int b, string c, int d) {
+        public void InitContextMenu(int x, int y, string objPath, int MenuType) {
             if ((this.m_InitContextMenuDelegate != null)) {
-                this.m_InitContextMenuDelegate(a, b, c, d);
+                this.m_InitContextMenuDelegate(x, y, objPath, MenuType);
             }
         }
         
