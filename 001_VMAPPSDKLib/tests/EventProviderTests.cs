@@ -24,7 +24,7 @@ public class EventProviderTests
     }
 
     [Theory, MemberData(nameof(Events))]
-    public void J1_HandlerGetsItsEventsArgumentsAndWritesBackRefValues(string eventInterfaceName, string eventName)
+    public void HandlerGetsItsEventsArgumentsAndWritesBackRefValues(string eventInterfaceName, string eventName)
     {
         Type eventInterface = EventInterfaces.Single(t => t.Name == eventInterfaceName);
         Type source = Attribute(eventInterface).SourceInterface;
@@ -54,7 +54,7 @@ public class EventProviderTests
     }
 
     [Fact]
-    public void J2_RemovingOneOfTwoHandlersUnadvisesItsOwnSinkOnly()
+    public void RemovingOneOfTwoHandlersUnadvisesItsOwnSinkOnly()
     {
         var control = new StandInControl(typeof(_INavigationCtlEvents));
         var events = (_INavigationCtlEvents_Event)Provider(typeof(_INavigationCtlEvents_Event), control);
@@ -78,7 +78,7 @@ public class EventProviderTests
     }
 
     [Theory, MemberData(nameof(Providers))]
-    public void J3_DisposeUnadvisesEverySink(string eventInterfaceName)
+    public void DisposeUnadvisesEverySink(string eventInterfaceName)
     {
         Type eventInterface = EventInterfaces.Single(t => t.Name == eventInterfaceName);
         Type source = Attribute(eventInterface).SourceInterface;
