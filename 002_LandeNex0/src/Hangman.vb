@@ -3,21 +3,18 @@ Public Class Hangman
     Private word As String = ""
 #Region "Guess Word"
     Public Function guess(ByVal letter As String)
-        Dim flag As Boolean = False
+        Dim found As Boolean = False
         ' Compares each character of the word with the lowercased letter, so the word is expected
         ' in lowercase. Returns True if at least one position matched.
         For ichr As Integer = 0 To word.Length - 1 Step 1
             If word.Substring(ichr, 1) = letter.ToLower() Then
-                Dim i As Integer
-                i = ichr
-                i += 1
-                ' Mid is 1-based, hence the +1 above. The uppercase letter replaces the dash at
+                ' Mid is 1-based, hence the +1. The uppercase letter replaces the dash at
                 ' that position.
-                Mid(Me.lblGuess.Text, i, 1) = letter
-                flag = True
+                Mid(Me.lblGuess.Text, ichr + 1, 1) = letter
+                found = True
             End If
         Next
-        Return flag
+        Return found
     End Function
 #End Region
 
@@ -64,7 +61,7 @@ Public Class Hangman
             ' Index range is 0 to 849. The loop repeats until the word meets the minimum length,
             ' so a word of the maximum length (11) must exist.
             Do
-3:              word = lstWords.Items(ra.Next(0, 850))
+                word = lstWords.Items(ra.Next(0, 850))
             Loop Until word.Length >= NumericUpDown1.Value
             lblChances.Text = "0"
             PictureBox1.Image = GetImage(PictureBox1.Size)
@@ -90,7 +87,7 @@ Public Class Hangman
         Button1_Click(Nothing, Nothing)
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Hangman_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Button1_Click(Nothing, Nothing)
     End Sub
 
